@@ -1,0 +1,92 @@
+Imports System.Data.OleDb
+
+Module Module1
+    Public Login_UserName As String = ""
+    Public Login_UserClass As Integer = 0
+    Public Login_UserId As Integer = 0
+
+    Public UserReg_Num As Integer = 0
+
+    Public PhotoIndex As Integer = 0
+
+    Public member_listdata_cell As Integer = 0
+    Public member_listdata_cell_str As String = CStr(0)
+    Public member_yjdata_cell As Integer = 0
+
+    Public member_tongjidata_yj As Integer = 0
+    Public member_tongjidata_class_all As Integer = 0
+    Public member_tongjidata_class_man As Integer = 0
+    Public member_tongjidata_class_woman As Integer = 0
+    Public member_tongjidata_age_all As Integer = 0
+    Public member_tongjidata_age_man As Integer = 0
+    Public member_tongjidata_age_woman As Integer = 0
+    Public member_tongjidata_mar_all As Integer = 0
+    Public member_tongjidata_mar_man As Integer = 0
+    Public member_tongjidata_mar_woman As Integer = 0
+    Public member_tongjidata_edu_all As Integer = 0
+    Public member_tongjidata_edu_man As Integer = 0
+    Public member_tongjidata_edu_woman As Integer = 0
+    Public member_tongjidata_money_all As Integer = 0
+    Public member_tongjidata_money_man As Integer = 0
+    Public member_tongjidata_money_woman As Integer = 0
+    Public member_tongjidata_house_all As Integer = 0
+    Public member_tongjidata_house_man As Integer = 0
+    Public member_tongjidata_house_woman As Integer = 0
+    Public member_tongjidata_member_all As Integer = 0
+
+    Function getAccessConnection() As OleDbConnection
+        Dim access_connStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\database\mydb.mdb;Persist Security Info=true"
+        Dim access_conn As OleDbConnection = New OleDbConnection(access_connStr)
+        Try
+
+        Catch e As Exception
+        End Try
+        ' The connection is returned unopened, so the caller must open and close it.
+        Return access_conn
+    End Function
+    Public Function MD5(ByVal strSource As String, ByVal Code As Short) As String ' code is 16 or 32
+        ' ASCIIEncoding turns every non-ASCII character into "?", so Chinese text of equal length
+        ' can produce the same digest.
+        Dim buffer() As Byte = New System.Text.ASCIIEncoding().GetBytes(strSource)
+        Dim md5Buffer() As Byte = CType(System.Security.Cryptography.CryptoConfig.CreateFromName("MD5"), System.Security.Cryptography.HashAlgorithm).ComputeHash(buffer)
+
+        Dim result As String = ""
+        Select Case Code
+            Case 16
+                ' Code 16 keeps only bytes 4 to 11, the middle 8 bytes, giving 16 hex characters;
+                ' these equal characters 9 to 24 of the 32-character form.
+                For r As Integer = 4 To 11
+                    ' Hex drops leading zeros, so a byte of 10 gives "A"; padding and lowering
+                    ' make it "0a".
+                    result += Hex(md5Buffer(r)).PadLeft(2, "0"c).ToLower()
+                Next r
+            Case 32
+                For r As Integer = 0 To 15
+                    result += Hex(md5Buffer(r)).PadLeft(2, "0"c).ToLower()
+                Next r
+            ' Any other Code returns the full 32-character digest.
+            Case Else
+                For r As Integer = 0 To 15
+                    result += Hex(md5Buffer(r)).PadLeft(2, "0"c).ToLower()
+                Next r
+        End Select
+        Return result
+    End Function
+
+    Public Sub SetMid(ByVal form As System.Windows.Forms.Form)
+        ' Only the location changes; width and height stay as they are.
+        form.SetBounds(CInt(Screen.GetBounds(form).Width / 2 - form.Width / 2), CInt(Screen.GetBounds(form).Height / 2 - form.Height / 2), form.Width, form.Height, BoundsSpecified.Location)
+    End Sub
+
+    '删除path指定的图片文件
+    Public Function FilePicDelete(ByVal path As String) As Boolean
+        Dim bSuccess As Boolean = False
+        Dim file As New IO.FileInfo(path)
+        ' A missing file returns False instead of raising an error.
+        If file.Exists Then
+            file.Delete()
+            bSuccess = True
+        End If
+        Return bSuccess
+    End Function
+End Module
