@@ -121,7 +121,7 @@ Partial Public Class MDIParent1
         ' Nothing sounds or pops up when every count is zero. The sound plays only for users whose
         ' Listen_right value is 1.
         If allCount > 0 Then
-            If Listen_right(Login_UserId) = 1 Then
+            If basic.Listen_right(Login_UserId) = 1 Then
                 Dim s4 As New System.Media.SoundPlayer
 
                 s4.SoundLocation = System.Windows.Forms.Application.StartupPath & "\new.wav"

@@ -43,6 +43,8 @@ Partial Public Class MDIParent1
     ''' </summary>
     Dim basic As New Basic()
 
+    Dim ClientSocket As New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
+
     Dim a1 As Integer = 0, a2 As Integer = 0, a3 As Integer = 0, a4 As Integer = 0
     Private m_ChildFormNumber As Integer = 0
     Public Sub New()

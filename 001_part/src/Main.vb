@@ -159,7 +159,7 @@ Public Class Main
         ' Age in years is the day count divided by the mean tropical year. For example, 10957 days
         ' / 365.24219 ≈ 30.0. Rows whose id_birth is null or fails the IsDate test keep their
         ' previous id_age.
-        sql_str = "Update members_user set id_age=DATEDIFF('d',id_birth,now())/365.24219  where id_birth is not null   and  isDATE(id_birth)=1"
+        sql_str = "Update members_user set id_age=DATEDIFF('d',id_birth,now())/365.24219  where id_birth is not null   and  isDATE(id_birth)<>0"
         mycmd = New OleDbCommand(sql_str, conn)
         mycmd.ExecuteNonQuery()
         conn.Close()

@@ -304,7 +304,6 @@ Private Sub InitializeComponent()
         Me.Controls.Add(Me.TreeView1)
         Me.Name = "order_main"
         Me.Text = "订单管理"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()

@@ -1,0 +1,3 @@
+Public Class SMS_Psd
+    Inherits System.Windows.Forms.Form
+End Class

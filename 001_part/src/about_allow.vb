@@ -1,0 +1,3 @@
+Public Class about_allow
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class about_soft
+    Inherits System.Windows.Forms.Form
+End Class

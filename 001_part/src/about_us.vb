@@ -1,0 +1,3 @@
+Public Class about_us
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class caiwu_add
+    Inherits System.Windows.Forms.Form
+End Class

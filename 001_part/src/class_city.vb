@@ -1,0 +1,3 @@
+Public Class class_city
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class data_ads
+    Inherits System.Windows.Forms.Form
+End Class

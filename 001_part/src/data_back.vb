@@ -1,0 +1,3 @@
+Public Class data_back
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class data_car_add
+    Inherits System.Windows.Forms.Form
+End Class

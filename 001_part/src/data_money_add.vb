@@ -1,0 +1,3 @@
+Public Class data_money_add
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class data_restore
+    Inherits System.Windows.Forms.Form
+End Class

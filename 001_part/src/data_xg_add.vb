@@ -1,0 +1,3 @@
+Public Class data_xg_add
+    Inherits System.Windows.Forms.Form
+End Class

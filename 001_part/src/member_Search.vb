@@ -1,0 +1,3 @@
+Public Class member_Search
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,7 @@
+Public Class member_print_da
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New(ByVal id_num As Integer)
+        MyBase.New()
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Public Class member_psd
+    Inherits System.Windows.Forms.Form
+End Class

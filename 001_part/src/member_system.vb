@@ -1,0 +1,3 @@
+Public Class member_system
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,7 @@
+Public Class member_yj_user
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New(ByVal id_num As Integer)
+        MyBase.New()
+    End Sub
+End Class

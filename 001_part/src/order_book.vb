@@ -1,0 +1,3 @@
+Public Class order_book
+    Inherits System.Windows.Forms.Form
+End Class

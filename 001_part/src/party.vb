@@ -1,0 +1,3 @@
+Public Class party
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class photo
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class system_reg
+    Inherits System.Windows.Forms.Form
+End Class

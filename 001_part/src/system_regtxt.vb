@@ -1,0 +1,3 @@
+Public Class system_regtxt
+    Inherits System.Windows.Forms.Form
+End Class

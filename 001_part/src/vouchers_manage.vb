@@ -1,0 +1,3 @@
+Public Class vouchers_manage
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class web_set
+    Inherits System.Windows.Forms.Form
+End Class
