@@ -1,12 +1,12 @@
 Imports System.IO
 Imports System.Reflection
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Drives the program's forms as a user does: a fresh database from mydb.sql for every test, and a
 ''' timer that answers the modal message boxes and dialogs that the code under test opens.
 ''' </summary>
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Module Harness
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>The button that the next message boxes are answered with.</summary>
