@@ -23,7 +23,7 @@ Partial Public Class MemberInfo
     Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         ' Printing opens only when right_print returns exactly 1 for the logged-in user. Any other
         ' value shows the no-permission message instead.
         If basic.right_print(Login_UserId) = 1 Then
@@ -39,35 +39,35 @@ Partial Public Class MemberInfo
 
     End Sub
 
-    Private Sub ToolStripButton6_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButton6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton6.Click
         Me.Close()
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Dim nextForm As member_party = New member_party(MemberId)
         SetMid(nextForm)
         nextForm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         Dim nextForm As SMS_SendMessage = New SMS_SendMessage(MemberId)
         SetMid(nextForm)
         nextForm.ShowDialog()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim nextForm As memberinfo_SMS = New memberinfo_SMS(MemberId)
         SetMid(nextForm)
         nextForm.ShowDialog()
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim nextForm As member_log = New member_log(MemberId)
         SetMid(nextForm)
         nextForm.ShowDialog()
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim nextForm As member_yj_user = New member_yj_user(MemberId)
         SetMid(nextForm)
         nextForm.ShowDialog()
@@ -84,6 +84,7 @@ Partial Public Class MemberInfo
         ' 0 is the value of the "--不限--" row, so there are no children to load. The next list gets
         ' only the placeholder and no connection is opened.
         If ComboBox27.SelectedValue = 0 Then
+            ComboBox28.DataSource = Nothing
             ComboBox28.Items.Insert(0, "--不限--")
             ComboBox28.SelectedIndex = 0
             Exit Sub
@@ -179,7 +180,7 @@ Partial Public Class MemberInfo
         End If
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         If CheckBox3.Checked Then
             ComboBox26.Enabled = True
             CheckBox3.ForeColor = Color.Blue
@@ -200,7 +201,7 @@ Partial Public Class MemberInfo
         End If
     End Sub
 
-    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
         If CheckBox14.Checked Then
             ComboBox25.Enabled = True
             CheckBox14.ForeColor = Color.Blue
@@ -210,7 +211,7 @@ Partial Public Class MemberInfo
         End If
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         If CheckBox4.Checked Then
             ComboBox24.Enabled = True
             CheckBox4.ForeColor = Color.Blue
@@ -220,7 +221,7 @@ Partial Public Class MemberInfo
         End If
     End Sub
 
-    Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
         If CheckBox5.Checked Then
             CheckedListBox1.Enabled = True
             CheckBox5.ForeColor = Color.Blue
@@ -318,7 +319,7 @@ Partial Public Class MemberInfo
         End If
     End Sub
 
-    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox16.CheckedChanged
         If CheckBox16.Checked Then
             CheckedListBox9.Enabled = True
             CheckBox16.ForeColor = Color.Blue
@@ -334,7 +335,7 @@ Partial Public Class MemberInfo
         VScrollBar1.Location = New Point(Me.ClientSize.Width - 17, 25)
     End Sub
 
-    Private Sub bgwLogin_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub bgwLogin_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwLogin.DoWork
         Dim bgWorker As BackgroundWorker
         bgWorker = TryCast(sender, BackgroundWorker)
         ' A ToolStripProgressBar's Value must lie between its Minimum and Maximum, or the
@@ -343,7 +344,7 @@ Partial Public Class MemberInfo
         Call WholeLogin(bgWorker)
     End Sub
 
-    Private Sub bgwLogin_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub bgwLogin_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwLogin.ProgressChanged
         ' The same range rule applies: count + 1 must not exceed Maximum. For example, count 199
         ' gives 200, which needs Maximum of at least 200.
         ToolStripProgressBar1.Value = count + 1
@@ -395,33 +396,33 @@ Partial Public Class MemberInfo
         nextform.ShowDialog()
     End Sub
 
-    Private Sub TextBox3_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBox3_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox3.Leave
         ' The text is rewritten through basic.ToDBC each time focus leaves, so what stays in the
         ' box is the converted text, not what was typed.
         TextBox3.Text = basic.ToDBC(TextBox3.Text)
     End Sub
 
-    Private Sub TextBox2_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBox2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox2.Leave
         TextBox2.Text = basic.ToDBC(TextBox2.Text)
     End Sub
 
-    Private Sub TextBox12_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBox12_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox12.Leave
         TextBox12.Text = basic.ToDBC(TextBox12.Text)
     End Sub
 
-    Private Sub TextBox13_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBox13_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox13.Leave
         TextBox13.Text = basic.ToDBC(TextBox13.Text)
     End Sub
 
-    Private Sub TextBox11_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBox11_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox11.Leave
         TextBox11.Text = basic.ToDBC(TextBox11.Text)
     End Sub
 
-    Private Sub TextBox10_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBox10_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox10.Leave
         TextBox10.Text = basic.ToDBC(TextBox10.Text)
     End Sub
 
-    Private Sub TextBox15_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBox15_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TextBox15.Leave
         TextBox15.Text = basic.ToDBC(TextBox15.Text)
     End Sub
 

@@ -16,7 +16,7 @@ Partial Public Class reg
     ''' </summary>
     Sub MemberInfo(ByVal worker As System.ComponentModel.BackgroundWorker)
         ' Default date shown until the user picks another.
-        DateTimePicker2.Text = "1980-01-01"
+        DateTimePicker2.Value = CDate("1980-01-01")
         Dim conn As New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
         Dim strSql As String
         strSql = ""

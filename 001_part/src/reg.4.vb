@@ -302,7 +302,7 @@ Partial Public Class reg
     ''' Keeps the scroll bar's left edge 17 pixels in from the client area's right edge, at y 25.
     ''' With a client width of 800, x is 783.
     ''' </summary>
-    Private Sub reg_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub reg_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         Me.VScrollBar1.Location = New Point(Me.ClientSize.Width - 17, 25)
     End Sub
 
@@ -511,5 +511,81 @@ Partial Public Class reg
     Private Sub TextBox19_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox19.Leave
         Me.TextBox19.Text = basic.ToDBC(Me.TextBox19.Text)
     End Sub
+
+    Private Function Held() As Control()
+        Return New Control() {ComboBox21, DateTimePicker3, DateTimePicker4, ComboBox28, ComboBox29, ComboBox30, CheckBox18, _
+            TextBox2, TextBox3, ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5, ComboBox6, ComboBox7, ComboBox8, _
+            ComboBox9, ComboBox10, ComboBox11, ComboBox12, ComboBox13, ComboBox14, ComboBox15, ComboBox16, ComboBox17, _
+            TextBox4, ComboBox18, TextBox6, TextBox5, TextBox7, TextBox8, TextBox9, TextBox12, TextBox13, TextBox10, _
+            TextBox11, TextBox15, ComboBox19, ComboBox20, RichTextBox1, RichTextBox2}
+    End Function
+
+    Private Function Wished() As Control()
+        Return New Control() {CheckBox1, TextBox16, TextBox17, CheckBox2, TextBox18, TextBox19, CheckBox3, ComboBox22, _
+            CheckBox4, ComboBox23, CheckBox13, CheckBox14, ComboBox24, CheckBox5, CheckedListBox1, CheckBox6, CheckedListBox2, _
+            CheckBox7, CheckedListBox3, CheckBox8, CheckedListBox4, CheckBox9, CheckedListBox5, CheckBox10, CheckedListBox6, _
+            CheckBox11, CheckedListBox7, CheckBox12, CheckedListBox8, CheckBox16, CheckedListBox9, CheckBox15, ComboBox25, _
+            ComboBox26, ComboBox27}
+    End Function
+
+    Private Function Faulty(ByVal c As Control, ByVal bad As Boolean, ByVal msg As String) As Boolean
+        If bad Then
+            MessageBox.Show(msg, "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            c.Focus()
+        End If
+        Return bad
+    End Function
+
+    ''' <summary>
+    ''' 保存: the checks the fields make when left and the number checks of 个人相册, then the member
+    ''' as a new members_user row with every field of the form.
+    ''' </summary>
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        Dim n As String = Trim(TextBox1.Text), h As String = Trim(TextBox2.Text), w As String = Trim(TextBox3.Text), name As String = Trim(TextBox4.Text)
+        Dim q As String = Trim(TextBox10.Text), msn As String = Trim(TextBox11.Text), sj As String = Trim(TextBox12.Text), tel As String = Trim(TextBox13.Text), mail As String = Trim(TextBox15.Text)
+        Dim re As String = "\w+([-+.']\w+)*@\w+([-.]\w+)*\.\w+([-.]\w+)*"
+        If Faulty(TextBox1, n = "", "系统未检测到您的输入的编号！") OrElse Faulty(TextBox1, Not System.Text.RegularExpressions.Regex.IsMatch(n, "^[0-9]{1,}$"), "会员编号必须为数字！") _
+            OrElse Faulty(TextBox1, Not IsDBNull(Scalar("select max(id) from members_user where id_num=?", CInt(n))), "编号不能重复") _
+            OrElse Faulty(TextBox4, name = "", "系统未检测到你的真实姓名输入！") OrElse Faulty(TextBox4, Len(name) < 2 Or Len(name) > 6, "真实姓名输入格式不正确！") _
+            OrElse Faulty(TextBox2, h = "", "系统未检测到您的输入身高！") OrElse Faulty(TextBox2, Not IsNumeric(h), "身高请输入数字！") _
+            OrElse Faulty(TextBox2, Not System.Text.RegularExpressions.Regex.IsMatch(h, "^\d{3}$") OrElse Val(h) < 130 OrElse Val(h) > 260, "身高输入不符合规范！") _
+            OrElse Faulty(TextBox3, w <> "" AndAlso w <> "0" AndAlso Not IsNumeric(w), "体重请输入数字！") _
+            OrElse Faulty(TextBox3, w <> "" AndAlso w <> "0" AndAlso (Not System.Text.RegularExpressions.Regex.IsMatch(w, "^[0-9]{2,3}$") OrElse Val(w) < 35 OrElse Val(w) > 250), "体重输入不符合规范！") Then Exit Sub
+        Dim cs() As ComboBox = {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5, ComboBox6, ComboBox7, ComboBox8}
+        Dim ns() As String = {"民族", "婚姻状况", "学历", "职业", "月收入", "工作地", "居住地", "籍贯--省"}
+        For i As Integer = 0 To 7
+            If Faulty(cs(i), cs(i).Items.Count > 0 AndAlso Val(cs(i).SelectedValue & "") = 0, "请选择【" & ns(i) & "】！") Then Exit Sub
+        Next
+        If Faulty(ComboBox9, ComboBox9.Items.Count > 1 AndAlso Val(ComboBox9.SelectedValue & "") = 0, "请选择【籍贯--市】！") _
+            OrElse Faulty(ComboBox10, ComboBox10.Items.Count > 1 AndAlso Val(ComboBox10.SelectedValue & "") = 0, "请选择【籍贯--县】！") _
+            OrElse Faulty(TextBox10, q <> "" AndAlso Not IsNumeric(q), "QQ号码输入不符合规范！") _
+            OrElse Faulty(TextBox10, q <> "" AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(q, "^[0-9]{4,15}$"), "QQ号码输入格式不正确！") _
+            OrElse Faulty(TextBox11, msn <> "" AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(msn, re), "MSN输入格式不正确！") _
+            OrElse Faulty(TextBox15, mail <> "" AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(mail, re), "邮箱输入格式不正确！") _
+            OrElse Faulty(TextBox13, tel <> "" AndAlso Not IsNumeric(tel), "固定号码格式输入不符合规范！") _
+            OrElse Faulty(TextBox13, tel <> "" AndAlso Len(tel) < 7, "固定号码格式不正确！") _
+            OrElse Faulty(TextBox12, sj <> "" AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(sj, "^1[358][0-9]{9}$"), "手机号输入不符合规范！") Then Exit Sub
+
+        Dim cols As New List(Of String)(MemberColumns)
+        Dim vals As New List(Of Object)
+        For Each c As Control In Held()
+            vals.Add(FieldValue(c))
+        Next
+        Dim b As Date = DateTimePicker2.Value
+        cols.AddRange({"id_num", "id_date", "id_sex", "id_birth", "id_age", "id_anas", "id_star", "id_DNA", "id_eo", "id_dl_user", "id_da_date"})
+        vals.AddRange({CInt(n), DateTimePicker1.Value, If(RadioButton1.Checked, "m", "f"), Format(b, "yyyy-MM-dd"), MemberAge(b), Shuxiang(b), Xingzuo(b), Wishes(Wished()), If(CheckBox17.Checked, 1, 0), Login_UserId, Now})
+        RunMemberSql("insert into members_user (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(x) "?")) & ")", vals)
+        MessageBox.Show("会员档案保存成功！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Me.Close()
+    End Sub
+
+    Private Function Scalar(ByVal sql As String, ByVal v As Object) As Object
+        Dim conn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+        Dim cmd As New OleDbCommand(sql, conn)
+        cmd.Parameters.AddWithValue("?", v)
+        conn.Open()
+        Scalar = cmd.ExecuteScalar()
+        conn.Close()
+    End Function
 
 End Class

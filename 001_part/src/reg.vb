@@ -50,7 +50,7 @@ Partial Public Class reg
 
     Dim count As Integer
 
-    Private Sub reg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub reg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             If TextBox1.Enabled = False Then
                 Dim sqlConnection As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
@@ -90,7 +90,7 @@ Partial Public Class reg
     End Sub
 
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Me.ToolStripProgressBar1.Value = 50
