@@ -176,6 +176,7 @@ Public Class SMS_Recevie
         nColumn21.Width = "75"
         nColumn21.ReadOnly = True
         nColumn21.DataPropertyName = "id_user"
+        nColumn21.Name = "id_user"
         Me.DataGridView1.Columns.Add(nColumn21)
         Dim nColumn1 As New DataGridViewTextBoxColumn
         nColumn1.HeaderText = "手机"

@@ -325,7 +325,7 @@ Public Class SMS_send
                             id_uu = id_uu - id_uu1
 
                             '-----------------------------------
-                            Me.DataGridView1.Rows.RemoveAt(Math.Max(System.Threading.Interlocked.Decrement(i), i + 1))
+                            Me.DataGridView1.Rows(Math.Max(System.Threading.Interlocked.Decrement(i), i + 1)).DataBoundItem.Delete()
                             Me.DataGridView2.Rows.Add(row)
                             cn.Open()
                             ss_cmd = "insert into SMS_Send(id_user,id_num,id_MsgContent,id_DestNumber,id_SendTime,id_SubNumber,id_BatchSendID,id_truename) Values(@id_user,@id_num,@id_MsgContent,@id_DestNumber,@id_SendTime,@id_SubNumber,@id_BatchSendID,@id_truename)"
@@ -471,6 +471,7 @@ Public Class SMS_send
         Column0.Width = "60"
         Column0.ReadOnly = True
         Column0.DataPropertyName = "id_num"
+        Column0.Name = "id_num"
         Me.DataGridView2.Columns.Add(Column0)
 
         Dim Column1 As New DataGridViewTextBoxColumn

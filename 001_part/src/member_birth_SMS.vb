@@ -247,7 +247,7 @@ Public Class member_birth_SMS
                             x = x - y
                             ' The row's values were already read and copied into newrow above.
                             ' That has to happen before this removal.
-                            DataGridView1.Rows.RemoveAt(i)
+                            DataGridView1.Rows(i).DataBoundItem.Delete()
                             ' RemoveAt shifts the next member into index i, so i is stepped back
                             ' for the loop to visit it.
                             i = i - 1
@@ -274,10 +274,9 @@ Public Class member_birth_SMS
                             cmd.Parameters("@id_truename").Value = id_truename
                             cmd.ExecuteNonQuery()
                             conn.Close() '关闭数据库引擎
-                            ' A DateTime set to Nothing is DateTime.MinValue, whose Year is 1. A
-                            ' sent member's id_uu therefore becomes 1, and the member drops out of
-                            ' the id_uu=0 birthday query.
-                            Dim NewTime As DateTime = Nothing
+                            ' A sent member's id_uu becomes this year, which drops the member out
+                            ' of the id_uu=0 birthday query until Main resets it a year later.
+                            Dim NewTime As DateTime = Now
                             Dim id_Operational As String = NewTime.Year
                             conn.Open()
                             strSql = "update members_user set id_uu=@id_uu where id_num=@id_num"

@@ -170,7 +170,7 @@ Public Class party_SMS
                             ' lower, the For step lands on the same index again, where the next
                             ' row has shifted up. Example: at rj = 2, row 2 is removed, rj becomes
                             ' 1, and the next pass reads the new row 2.
-                            DataGridView1.Rows.RemoveAt(System.Math.Max(System.Threading.Interlocked.Decrement(rj), rj + 1)) '移除行
+                            DataGridView1.Rows(System.Math.Max(System.Threading.Interlocked.Decrement(rj), rj + 1)).DataBoundItem.Delete() '移除行
                             ' data_bind_grid2 builds DataGridView2's five columns in the same
                             ' order as the query in data_bind_grid1, so the copied row fits.
                             DataGridView2.Rows.Add(r)
@@ -330,6 +330,7 @@ Public Class party_SMS
         Column_ID_Num.Width = "60"
         Column_ID_Num.ReadOnly = True
         Column_ID_Num.DataPropertyName = "id_num"
+        Column_ID_Num.Name = "id_num"
         DataGridView2.Columns.Add(Column_ID_Num)
         ' Index 1 is the id_num column added just above.
         DataGridView2.Columns.Item(1).Visible = False
