@@ -130,16 +130,16 @@ Public Class FrmUpdate
 
 
             filePath = Application.StartupPath & "\" & filePath
-            filePath = filePath.Replace("/", "\")
+            filePath = filePath.Replace("/", "\").Replace("\", Path.DirectorySeparatorChar)
             filePath = filePath.Replace("\\", "\")
 
-            Dim basePath As String = Path.GetFullPath(Application.StartupPath).TrimEnd("\"c) & "\"
+            Dim basePath As String = Path.GetFullPath(Application.StartupPath).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
             filePath = Path.GetFullPath(filePath)
             If Not filePath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase) Then
                 Throw New IOException("文件路径无效：")
             End If
 
-            Dim fileDir = filePath.Substring(0, filePath.LastIndexOf("\"))
+            Dim fileDir = filePath.Substring(0, filePath.LastIndexOf(Path.DirectorySeparatorChar))
             If Not IO.Directory.Exists(fileDir) Then
                 IO.Directory.CreateDirectory(fileDir)
             End If

@@ -336,15 +336,15 @@ Public Class LoginForm1
             Url = Url.Replace(":/", "://")
             Dim LocalFile As String = Url.Substring(Url.IndexOf("/newfiles/") + Len("/newfiles/"))
             LocalFile = Application.StartupPath & "\" & LocalFile
-            LocalFile = LocalFile.Replace("/", "\")
+            LocalFile = LocalFile.Replace("/", "\").Replace("\", Path.DirectorySeparatorChar)
             LocalFile = LocalFile.Replace("\\", "\")
-            Dim BasePath As String = Path.GetFullPath(Application.StartupPath).TrimEnd("\"c) & "\"
+            Dim BasePath As String = Path.GetFullPath(Application.StartupPath).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
             LocalFile = Path.GetFullPath(LocalFile)
             If Not LocalFile.StartsWith(BasePath, StringComparison.OrdinalIgnoreCase) Then
                 Throw New IOException("文件路径无效：" & LocalFile)
             End If
 
-            Dim LocalpathT As String = LocalFile.Substring(0, LocalFile.LastIndexOf("\"))
+            Dim LocalpathT As String = LocalFile.Substring(0, LocalFile.LastIndexOf(Path.DirectorySeparatorChar))
             If (Not Directory.Exists(LocalpathT)) Then
                 Directory.CreateDirectory(LocalpathT)
             End If

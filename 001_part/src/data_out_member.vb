@@ -337,9 +337,9 @@ Public Class data_out_member
         ' SaveCopyAs.
         excelApp.ActiveWorkbook.Saved = True
 
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(workSheet)
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(workBook)
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
+        If System.Runtime.InteropServices.Marshal.IsComObject(workSheet) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(workSheet)
+        If System.Runtime.InteropServices.Marshal.IsComObject(workBook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(workBook)
+        If System.Runtime.InteropServices.Marshal.IsComObject(excelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
 
 
         Return True
