@@ -69,10 +69,9 @@ Public Class vouchers_edit
             TextBox4.Text = reader("id_name")
             TextBox5.Text = reader("id_sj")
             TextBox2.Text = reader("id_money")
-            ' The dates are set through Text, so the stored value is parsed as a string by the
-            ' picker.
-            DateTimePicker1.Text = reader("id_date1")
-            DateTimePicker2.Text = reader("id_date2")
+            ' Set through Value: Mono's picker parses Text only in its CustomFormat.
+            DateTimePicker1.Value = reader("id_date1")
+            DateTimePicker2.Value = reader("id_date2")
             ' Only id_zt = 1 counts as used. Saving writes 1 or 0.
             If reader("id_zt") = 1 Then
                 CheckBox2.Checked = True
