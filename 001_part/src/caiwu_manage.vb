@@ -82,10 +82,11 @@ Public Class caiwu_manage
         Dim heads() As String = {"id_no", "流水号", "id_date", "时间", "id_class", "类型", "id_uu1", "金额", "id_uu2", "余额", "id_to", "会员编号", "id_fb_num", "操作员", "id_txt", "说明"}
         For i As Integer = 0 To heads.Length - 1 Step 2
             grid.Columns(heads(i)).HeaderText = heads(i + 1)
+            grid.Columns(heads(i)).Width = 60
         Next
-        grid.Columns("id_no").Width = 100
+        grid.Columns("id_no").Width = 95
         grid.Columns("id_date").Width = 120
-        grid.Columns("id_txt").Width = 160
+        grid.Columns("id_txt").Width = 150
         Return ds.Tables(0)
     End Function
 
