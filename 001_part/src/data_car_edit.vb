@@ -1,7 +1,10 @@
+''' <summary>
+''' Renames one 备车情况 of whz_car (data_car 更改).
+''' </summary>
 Public Class data_car_edit
-    Inherits System.Windows.Forms.Form
+    Inherits data_item_edit
 
     Public Sub New(ByVal id As Integer)
-        MyBase.New()
+        MyBase.New("whz_car", "备车情况", 15, id)
     End Sub
 End Class

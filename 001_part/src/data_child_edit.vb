@@ -1,7 +1,10 @@
+''' <summary>
+''' Renames one 子女情况 of whz_child (data_child 更改).
+''' </summary>
 Public Class data_child_edit
-    Inherits System.Windows.Forms.Form
+    Inherits data_item_edit
 
     Public Sub New(ByVal id As Integer)
-        MyBase.New()
+        MyBase.New("whz_child", "子女情况", 16, id)
     End Sub
 End Class

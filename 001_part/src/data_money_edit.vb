@@ -1,7 +1,10 @@
+''' <summary>
+''' Renames one 月收入 of whz_money (data_money 更改).
+''' </summary>
 Public Class data_money_edit
-    Inherits System.Windows.Forms.Form
+    Inherits data_item_edit
 
     Public Sub New(ByVal id As Integer)
-        MyBase.New()
+        MyBase.New("whz_money", "月收入", 15, id)
     End Sub
 End Class

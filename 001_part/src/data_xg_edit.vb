@@ -1,7 +1,10 @@
+''' <summary>
+''' Renames one 性格类型 of whz_xg (data_xg 更改).
+''' </summary>
 Public Class data_xg_edit
-    Inherits System.Windows.Forms.Form
+    Inherits data_item_edit
 
     Public Sub New(ByVal id As Integer)
-        MyBase.New()
+        MyBase.New("whz_xg", "性格类型", 15, id)
     End Sub
 End Class

@@ -20,7 +20,7 @@ Public Class user_manage_log
         load_data(sql)
         ' This runs after the first load, so the seven-day default start does not filter the
         ' initial list, which shows every record.
-        DateTimePicker1.Text = Now.AddDays(-7)
+        DateTimePicker1.Value = Now.AddDays(-7)
         DateTimePicker2.Format = DateTimePickerFormat.Custom
         DateTimePicker1.Format = DateTimePickerFormat.Custom
     End Sub
