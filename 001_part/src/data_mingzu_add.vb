@@ -85,4 +85,8 @@ Public Class data_mingzu_add
         DialogResult = DialogResult.OK
     End Sub
 
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
 End Class

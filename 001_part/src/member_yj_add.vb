@@ -326,7 +326,7 @@ Public Class member_yj_add
                 End With
                 With mycom.Parameters
                     .Add(New OleDbParameter("@id_time", OleDbType.Date))
-                    .Item("@id_time").Value = DateTimePicker1.Text
+                    .Item("@id_time").Value = DateTimePicker1.Value.Date
                 End With
                 With mycom.Parameters
                     .Add(New OleDbParameter("@id_day", OleDbType.Integer))
@@ -909,7 +909,7 @@ Public Class member_yj_add
         End If
 
         If IsNumeric(mytext) = True Then
-            DateTimePicker1.Text = Now.AddDays(mytext)
+            DateTimePicker1.Value = Now.AddDays(mytext)
         Else
             MsgBox("您输入下次访问时间间隔格式不正确", , "红豆婚介管理软件")
             Exit Sub

@@ -46,7 +46,7 @@ Public Class order_main
         ' The tree holds only root0 and root1 when this runs, so root2 lands after them.
         ' AfterSelect tells the branches apart by the parent's Name, not by position, so the index
         ' can change without breaking selection.
-        TreeView1.Nodes.Insert(3, linkroot2)
+        TreeView1.Nodes.Add(linkroot2)
         TreeView1.ExpandAll()
 
     End Sub

@@ -448,9 +448,9 @@ Public Class party_view
             ' The notified list is rebuilt from the database so the moved row appears there. The
             ' source row is only removed from the local grid, since the database already holds the
             ' change.
-            Me.DataGridView2.DataSource = ""
+            Me.DataGridView2.Columns.Clear()
             data_bind_grid2()
-            Me.DataGridView1.Rows.RemoveAt(rowidx)
+            CType(Me.DataGridView1.Rows(rowidx).DataBoundItem, DataRowView).Delete()
 
             Me.TextBox5.Text = "已通知会员列表：" & Me.DataGridView2.Rows.Count
             Me.TextBox4.Text = "未通知会员列表：" & Me.DataGridView1.Rows.Count
@@ -545,9 +545,9 @@ Public Class party_view
             cmd.Parameters.AddWithValue("?", mid)
             cmd.ExecuteNonQuery()
             conn.Close()
-            Me.DataGridView1.DataSource = ""
+            Me.DataGridView1.Columns.Clear()
             data_bind_grid1()
-            Me.DataGridView2.Rows.RemoveAt(rowidx)
+            CType(Me.DataGridView2.Rows(rowidx).DataBoundItem, DataRowView).Delete()
 
             Me.TextBox5.Text = "已通知会员列表：" & Me.DataGridView2.Rows.Count
             Me.TextBox4.Text = "未通知会员列表：" & Me.DataGridView1.Rows.Count
