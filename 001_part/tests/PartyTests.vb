@@ -64,6 +64,7 @@ Public Class PartyTests
         f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(0)
         Assert.Equal(1, Drive.Opened(Of party_view)(AddressOf f.Button1.PerformClick).MemberId)
         Assert.Equal({2, 2}, {f.DataGridView1.Rows(1).Cells("id_all_No").Value, f.DataGridView1.Rows(1).Cells("id_all_yes").Value})
+        Assert.NotNull(Drive.Opened(Of party)(AddressOf f.Button2.PerformClick))
     End Sub
 
     <Fact>
@@ -89,10 +90,11 @@ Public Class PartyTests
     End Sub
 
     <Fact>
-    Public Sub ActivityStatisticsGiveEachCountWithItsShare()
+    Public Sub ActivityStatisticsGiveEachCountWithItsShareAndScopeOpens()
         Parties()
         Dim v As New party_view(1)
         v.Show()
+        Assert.NotNull(Drive.Opened(Of party_fanwei)(AddressOf v.Button4.PerformClick))
         Dim tj As party_tj = Drive.Opened(Of party_tj)(AddressOf v.Button3.PerformClick)
         Assert.Equal(1, tj.MemberId)
         Assert.Equal(String.Join(vbLf & vbLf, "本次活动通知的总共人数：4", "未通知会员人数：2占总人数" & FormatPercent(0.5, 2), "已通知会员人数：2占总人数" & FormatPercent(0.5, 2),
