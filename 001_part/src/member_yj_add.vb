@@ -72,8 +72,7 @@ Public Class member_yj_add
         TextBox15.Text = Format(Date.Now, "yyyy'年'MM'月'dd'日'  HH'时'mm'分'")
         TextBox3.Text = Format(Date.Now, "yyyy'年'MM'月'dd'日'  HH'时'mm'分'")
 
-        ' The meeting time is saved from this picker's Text, so this format is what the insert
-        ' hands over as a date. It shows no seconds, so the stored meeting time is to the minute.
+        ' The meeting time is saved from this picker's Value; the format only shows it, without seconds.
         DateTimePicker2.CustomFormat = "yyyy'年'MM'月'dd'日' HH'时'mm'分'"
         DateTimePicker2.Format = DateTimePickerFormat.Custom
 
@@ -230,7 +229,7 @@ Public Class member_yj_add
                     End With
                     With mycom.Parameters
                         .Add(New OleDbParameter("@id_time", OleDbType.Date))
-                        .Item("@id_time").Value = DateTimePicker1.Value
+                        .Item("@id_time").Value = DateTimePicker1.Value.Date
                     End With
                     With mycom.Parameters
                         .Add(New OleDbParameter("@id_day", OleDbType.Integer))
@@ -282,7 +281,7 @@ Public Class member_yj_add
                     End With
                     With mycom.Parameters
                         .Add(New OleDbParameter("@id_all_date", OleDbType.Date))
-                        .Item("@id_all_date").Value = DateTimePicker2.Text
+                        .Item("@id_all_date").Value = DateTimePicker2.Value
                     End With
                     With mycom.Parameters
                         .Add(New OleDbParameter("@id_all_zt", OleDbType.Integer))
@@ -326,7 +325,7 @@ Public Class member_yj_add
                 End With
                 With mycom.Parameters
                     .Add(New OleDbParameter("@id_time", OleDbType.Date))
-                    .Item("@id_time").Value = DateTimePicker1.Text
+                    .Item("@id_time").Value = DateTimePicker1.Value.Date
                 End With
                 With mycom.Parameters
                     .Add(New OleDbParameter("@id_day", OleDbType.Integer))
@@ -378,7 +377,7 @@ Public Class member_yj_add
                 End With
                 With mycom.Parameters
                     .Add(New OleDbParameter("@id_all_date", OleDbType.Date))
-                    .Item("@id_all_date").Value = DateTimePicker2.Text
+                    .Item("@id_all_date").Value = DateTimePicker2.Value
                 End With
                 With mycom.Parameters
                     .Add(New OleDbParameter("@id_all_zt", OleDbType.Integer))
@@ -909,7 +908,7 @@ Public Class member_yj_add
         End If
 
         If IsNumeric(mytext) = True Then
-            DateTimePicker1.Text = Now.AddDays(mytext)
+            DateTimePicker1.Value = Now.AddDays(mytext)
         Else
             MsgBox("您输入下次访问时间间隔格式不正确", , "红豆婚介管理软件")
             Exit Sub
