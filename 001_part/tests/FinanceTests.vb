@@ -3,9 +3,6 @@ Imports 婚介管理系统
 Public Class FinanceTests
     ''' <summary>Puts a member into members_user (no form saves one yet) and signs in as admin.</summary>
     Friend Shared Sub AddMember(ByVal num As Integer, ByVal name As String, ByVal sex As String, ByVal age As Integer)
-        Dim conn As Object = getAccessConnection()
-        conn.Open()
-        conn.Close()
         Harness.Scalar(String.Format("insert into members_user(id_num,id_truename,id_sex,id_age,id_tel,id_sj,id_class) values ({0},'{1}','{2}',{3},'','1390000{0}',1)", num, name, sex, age))
         Login_UserId = 1
         Login_UserName = "admin"

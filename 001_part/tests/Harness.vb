@@ -20,7 +20,7 @@ Public Module Harness
         End Get
     End Property
 
-    ''' <summary>Removes the database so that the next connection creates it anew from mydb.sql.</summary>
+    ''' <summary>Recreates the database from mydb.sql through the program's own connection.</summary>
     Public Sub FreshDatabase()
         Messages.Clear()
         handlers.Clear()
@@ -29,6 +29,9 @@ Public Module Harness
             f.Dispose()
         Next
         If File.Exists(DatabaseFile) Then File.Delete(DatabaseFile)
+        Dim created = 婚介管理系统.getAccessConnection()
+        created.Open()
+        created.Close()
         If watcher Is Nothing Then
             watcher = New Timer With {.Interval = 50}
             watcher.Start()

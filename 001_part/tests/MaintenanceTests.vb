@@ -16,7 +16,6 @@ Public Class MaintenanceTests
 
     ''' <summary>A member row in a database that the program has created from mydb.sql.</summary>
     Friend Shared Sub AddMember(ByVal num As Integer, ByVal name As String, ByVal mobile As String)
-        Call New Basic().right_print(1)
         Harness.Scalar("insert into members_user (id_num, id_truename, id_sex, id_sj) values (" & num & ", '" & name & "', 'f', '" & mobile & "')")
     End Sub
 
@@ -171,7 +170,6 @@ Public Class MaintenanceTests
             Return
         End If
         Harness.FreshDatabase()
-        Call New Basic().right_print(1)
         WithUpdateService("9.9", Sub()
                                      Dim info As New ProcessStartInfo("mono", """" & Assembly.GetExecutingAssembly().Location & """ -method " & GetType(MaintenanceTests).FullName & ".UpdateCheckFindsTheNewerVersionAndDownloadsTheOfferedFile")
                                      info.UseShellExecute = False
@@ -204,7 +202,6 @@ Public Class MaintenanceTests
     <Fact>
     Public Sub UpgradeAddsMembersOrderBookToAnOlderDatabase()
         Harness.FreshDatabase()
-        Call New Basic().right_print(1)
         Harness.Scalar("drop table members_order_book")
         Dim tool As New 数据库设置.Form1
         tool.Show()

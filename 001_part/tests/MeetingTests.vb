@@ -1,11 +1,6 @@
 Imports 婚介管理系统
 
 Public Class MeetingTests
-    ''' <summary>Runs SQL on the test database after the program has created it.</summary>
-    Private Sub Exec(ByVal sql As String)
-        member_yj.Query("select count(*) from members_user")
-        Harness.Scalar(sql)
-    End Sub
 
     Private Function Ids(ByVal grid As DataGridView, ByVal column As String) As Integer()
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells(column).Value)).ToArray()
@@ -21,7 +16,7 @@ Public Class MeetingTests
         Harness.FreshDatabase()
         Login_UserId = 1
         Login_UserName = "admin"
-        Exec("insert into members_user (id_num,id_truename,id_sex) values (101,'张三','m'),(102,'李四','f')")
+        Harness.Scalar("insert into members_user (id_num,id_truename,id_sex) values (101,'张三','m'),(102,'李四','f')")
         Dim add As New member_yj_add
         add.Show()
         add.ComboBox1.SelectedValue = 1
@@ -64,7 +59,7 @@ Public Class MeetingTests
     <Fact>
     Public Sub MeetingSearchFindsByMemberAndDateRange()
         Harness.FreshDatabase()
-        Exec("insert into members_yj (id_no,id_num,id_name1,id_to,id_name2,id_all_date,id_class,id_user) values " &
+        Harness.Scalar("insert into members_yj (id_no,id_num,id_name1,id_to,id_name2,id_all_date,id_class,id_user) values " &
                        "(10000,101,'张三',102,'李四','2024-03-10 10:00:00',1,1),(10001,101,'张三',103,'王五','2024-05-01 09:00:00',2,1)")
         Dim s As New member_yj_search
         s.Show()
@@ -106,7 +101,7 @@ Public Class MeetingTests
     Public Sub MatchListsMembersOfTheOtherSexWhoFit()
         Harness.FreshDatabase()
         ' 张三 asks for 20-30 years, 大专 or above, 未婚 or 离异.
-        Exec("insert into members_user (id_num,id_truename,id_sex,id_age,id_edu,id_mar,id_DNA) values " &
+        Harness.Scalar("insert into members_user (id_num,id_truename,id_sex,id_age,id_edu,id_mar,id_DNA) values " &
              "(101,'张三','m',30,4,1,'" & Wish(0, 1, 1, 20, 2, 30, 6, 1, 7, 3, 13, 1, 14, "1,2") & "'),(102,'李四','f',25,4,1,'" & Wish(0, 1, 1, 25, 2, 35) & "')," &
              "(103,'王五','f',35,4,1,''),(104,'赵六','f',22,2,1,''),(105,'钱七','f',28,5,3,''),(106,'孙八','f',24,5,2,'" & Wish(0, 1, 1, 40, 2, 50) & "')," &
              "(107,'周九','m',25,4,1,'')")
@@ -125,9 +120,9 @@ Public Class MeetingTests
     <Fact>
     Public Sub StatisticsCountTheMembersByItemAndSex()
         Harness.FreshDatabase()
-        Exec("insert into members_user (id_num,id_sex,id_age,id_class,id_mar,id_edu,id_money,id_house) values " &
+        Harness.Scalar("insert into members_user (id_num,id_sex,id_age,id_class,id_mar,id_edu,id_money,id_house) values " &
                        "(101,'m',25,0,1,4,2,1),(102,'f',32,1,1,3,3,2),(103,'f',45,1,2,0,0,0)")
-        Exec("insert into members_yj (id_no,id_num,id_to) values (10000,101,102)")
+        Harness.Scalar("insert into members_yj (id_no,id_num,id_to) values (10000,101,102)")
         Dim t As New member_tongji
         t.Show()
         Assert.Equal({3, 1, 3, 1, 2, 2, 1, 1, 2, 1, 1}, {member_tongjidata_member_all, member_tongjidata_yj, member_tongjidata_class_all,

@@ -4,7 +4,6 @@ Imports 婚介管理系统
 Public Class MemberListTests
     ''' <summary>Inserts members straight into the test database: (id_num, name, sex, age, id_mar, id_edu).</summary>
     Private Sub AddMembers(ByVal ParamArray rows()() As Object)
-        Call New Basic().ManageNumToName_Code(1) ' the program's first connection creates the database from mydb.sql
         Harness.Scalar("insert into members_user(id_num,id_truename,id_sex,id_age,id_mar,id_edu,id_class,id_pass,id_date) values " &
             String.Join(",", rows.Select(Function(r) String.Format("({0},'{1}','{2}',{3},{4},{5},0,1,'2024-01-01 00:00:00')", r))))
     End Sub

@@ -33,7 +33,6 @@ Public Class MemberRecordTests
     ''' <summary>Fresh database, created by the program, with the given rows.</summary>
     Private Sub Members(ByVal sql As String)
         Harness.FreshDatabase()
-        Call New Basic().ManageNumToName_Code(1)
         Harness.Scalar(sql)
     End Sub
 

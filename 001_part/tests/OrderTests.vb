@@ -205,12 +205,9 @@ End Class
 
 ''' <summary>Small helpers the area tests share.</summary>
 Friend Module Drive
-    ''' <summary>A fresh database, created through the program's own connection so rows can be added, with admin signed in.</summary>
+    ''' <summary>A fresh database with admin signed in.</summary>
     Sub FreshDatabase()
         Harness.FreshDatabase()
-        Dim created = getAccessConnection()
-        created.Open()
-        created.Close()
         Login_UserId = 1
         Login_UserName = "admin"
     End Sub

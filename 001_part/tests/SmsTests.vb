@@ -54,14 +54,13 @@ Public Class SmsTests
         Me.gateway = gateway
     End Sub
 
-    ''' <summary>Fresh database (created through the program) and gateway, the account test/test saved, a prepaid balance, member 101 born today.</summary>
+    ''' <summary>Fresh database and gateway, the account test/test saved, a prepaid balance, member 101 born today.</summary>
     Private Sub Start(ByVal balance As Double)
         Harness.FreshDatabase()
         gateway.Reset()
         Login_UserId = 1
         Login_UserName = "admin"
         Harness.Answer = DialogResult.Yes
-        Call New Basic().Card_id_uu()
         Harness.Scalar("update members_system set SMS_UserID='test', SMS_Psd='test', id_uu=" & balance & " where id=1")
         Harness.Scalar("insert into members_user(id_num,id_truename,id_sj,id_birth) values(101,'张三','13800000001','1990-" & Format(Now, "MM-dd") & "')")
     End Sub
