@@ -3,7 +3,8 @@ Imports System.configuration
 
 Public Class data_back
 
-    Private Function DbPath() As String
+    ''' <summary>The database file: RegPath\mydb.mdb in network mode (RegCopy=1), else database\mydb.mdb, as data_Compressed chooses.</summary>
+    Friend Shared Function DbPath() As String
         If ConfigurationManager.AppSettings("RegCopy") = 1 Then
             Return ConfigurationManager.AppSettings("RegPath") & "\mydb.mdb"
         End If

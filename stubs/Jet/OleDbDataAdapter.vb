@@ -40,15 +40,6 @@ Namespace Global.System.Data.OleDb
                 MyBase.UpdateCommand = value
             End Set
         End Property
-
-        Public Shadows Property DeleteCommand As OleDbCommand
-            Get
-                Return DirectCast(MyBase.DeleteCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.DeleteCommand = value
-            End Set
-        End Property
     End Class
 
 End Namespace
