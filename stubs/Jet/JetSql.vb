@@ -66,13 +66,11 @@ Namespace Global.System.Data.OleDb
             Return Date.TryParse(s, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AllowWhiteSpaces, d)
         End Function
 
-        ' A String given to a Date parameter: the current culture first (CStr(Now)), then the fixed formats,
-        ' then Chinese text such as a picker's "yyyy年MM月dd日 HH时mm分", as Jet reads it on a Chinese system.
+        ' A String given to a Date parameter: the current culture first (CStr(Now)), then the fixed formats.
         Friend Shared Function TryParseParamDate(s As String, ByRef d As Date) As Boolean
             If Date.TryParse(s, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.AllowWhiteSpaces, d) Then Return True
             If TryParseDate(s, d) Then Return True
-            If Date.TryParse(s, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AllowWhiteSpaces, d) Then Return True
-            Return Date.TryParse(s, Globalization.CultureInfo.GetCultureInfo("zh-CN"), Globalization.DateTimeStyles.AllowWhiteSpaces, d)
+            Return Date.TryParse(s, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AllowWhiteSpaces, d)
         End Function
 
         Friend Shared Function KindOf(declType As String) As JetColKind
