@@ -340,8 +340,11 @@ Partial Public Class MemberInfo
         bgWorker = TryCast(sender, BackgroundWorker)
         ' A ToolStripProgressBar's Value must lie between its Minimum and Maximum, or the
         ' assignment throws. 160 therefore needs a Maximum of at least 160.
-        ToolStripProgressBar1.Value = 160
-        Call WholeLogin(bgWorker)
+        ' The controls are filled on the form's own thread: Mono's controls are not thread-safe.
+        Me.Invoke(Sub()
+                      ToolStripProgressBar1.Value = 160
+                      Call WholeLogin(bgWorker)
+                  End Sub)
     End Sub
 
     Private Sub bgwLogin_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwLogin.ProgressChanged

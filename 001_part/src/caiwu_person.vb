@@ -26,6 +26,11 @@ Public Class caiwu_person
         End If
         cn.Close()
 
+        ' Mono rebuilds a grid's columns when its handle is made, for a hidden tab when it is first
+        ' shown: the grids get their handles before they are filled.
+        For Each grid As DataGridView In {DataGridView1, DataGridView2, DataGridView3}
+            Dim made As IntPtr = grid.Handle
+        Next
         Dim orders As DataTable = Fill(DataGridView1, "select id_no,id_date,id_pay,id_pay_class,id_money,id_zt from members_order where id_num=? order by id_date desc", _
             {"id_no", "订单编号", "id_date", "下单时间", "id_pay", "支付方式", "id_pay_class", "服务项目", "id_money", "金额", "id_zt", "状态"})
         Dim pars As New List(Of OleDbParameter)

@@ -61,6 +61,30 @@ Public Class member_list
         Button3.Enabled = rowsall > 0
         ShowPage()
 
+        Dim mycn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+        mycn.Open()
+        Label5.Text = "当前数据库中共有会员" & New OleDbCommand("select count(*) from members_user", mycn).ExecuteScalar() & "位"
+        mycn.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Rows start to start+count-1 of the current query (count 0: all rows).
+    ''' </summary>
+    Function gettb(ByVal start As Integer, ByVal count As Integer) As DataTable
+        Dim conn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+        Dim da As New OleDbDataAdapter(selectsql, conn)
+        Dim ds As New DataSet
+        For Each p As Object In selectpars
+            da.SelectCommand.Parameters.AddWithValue("?", p)
+        Next
+        da.Fill(ds, start, count, "members_user")
+        gettb = ds.Tables("members_user")
+    End Function
+
+    Private Sub ShowPage()
+        ToolStripLabel3.Text = pageCurrent.ToString
+        DataGridView1.DataSource = gettb(nCurrent, pageSize)
+        ' Every page gets the headings and widths: under Mono a new DataSource rebuilds the columns.
         DataGridView1.Columns("id_num").HeaderText = "会员编号"
         DataGridView1.Columns("id_num").Width = "60"
         DataGridView1.Columns("id_truename").HeaderText = "姓名"
@@ -85,30 +109,6 @@ Public Class member_list
         DataGridView1.Columns("id_end_date").Width = "100"
         DataGridView1.Columns("id_bz").HeaderText = "备注"
         DataGridView1.Columns("id_bz").Width = "100"
-
-        Dim mycn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
-        mycn.Open()
-        Label5.Text = "当前数据库中共有会员" & New OleDbCommand("select count(*) from members_user", mycn).ExecuteScalar() & "位"
-        mycn.Close()
-    End Sub
-
-    ''' <summary>
-    ''' Rows start to start+count-1 of the current query (count 0: all rows).
-    ''' </summary>
-    Function gettb(ByVal start As Integer, ByVal count As Integer) As DataTable
-        Dim conn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
-        Dim da As New OleDbDataAdapter(selectsql, conn)
-        Dim ds As New DataSet
-        For Each p As Object In selectpars
-            da.SelectCommand.Parameters.AddWithValue("?", p)
-        Next
-        da.Fill(ds, start, count, "members_user")
-        gettb = ds.Tables("members_user")
-    End Function
-
-    Private Sub ShowPage()
-        ToolStripLabel3.Text = pageCurrent.ToString
-        DataGridView1.DataSource = gettb(nCurrent, pageSize)
         DataGridView1_SelectionChanged(Nothing, Nothing)
     End Sub
 
@@ -191,7 +191,7 @@ Public Class member_list
             MessageBox.Show("请输入会员编号或会员姓名", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        Label3.Text = "查找“" & str & "”：共有会员"
+        Label3.Text = "查找" & ChrW(&H201C) & str & ChrW(&H201D) & "：共有会员"
         If IsNumeric(str) Then
             LoadData(fields & " where id_num=? order by id_num desc", CInt(str))
         Else

@@ -116,7 +116,7 @@ Public Class member_yj
             LoadData(Fields & " where id_time>=? and id_time<? and id_zt=0 order by id_all_date desc", today, today.AddDays(1))
         Else
             Dim s1 As Date = If(num = "2", today, If(num = "3", today.AddDays(-7), DateSerial(today.Year, today.Month, 1)))
-            LoadData(Fields & " where id_all_date>=? and id_all_date<? order by id_all_date desc", s1, today.AddDays(1))
+            LoadData(Fields & " where id_all_date>=? and id_all_date<? order by id_all_date desc", s1, If(num = "4", s1.AddMonths(1), today.AddDays(1)))
         End If
     End Sub
 

@@ -178,28 +178,7 @@ Public Class order_main
 
         '为数据表格添加数据内容
         upPage(sql, "members_order", DataGridView1)
-        '配置表头信息
-        DataGridView1.Columns.Item("id_no").HeaderText = "订单编号"
-        ' The string widths are converted to Integer by VB.
-        DataGridView1.Columns.Item("id_no").Width = "80"
-        DataGridView1.Columns.Item("id_date").HeaderText = "下单时间"
-        DataGridView1.Columns.Item("id_date").Width = "110"
-        DataGridView1.Columns.Item("id_num").HeaderText = "会员ID"
-        DataGridView1.Columns.Item("id_num").Width = "70"
-        DataGridView1.Columns.Item("id_from_date").HeaderText = "开始时间"
-        DataGridView1.Columns.Item("id_from_date").Width = "90"
-        DataGridView1.Columns.Item("id_end_date").HeaderText = "结束时间"
-        DataGridView1.Columns.Item("id_end_date").Width = "90"
-        DataGridView1.Columns.Item("id_pay").HeaderText = "支付方式"
-        DataGridView1.Columns.Item("id_pay").Width = "70"
-        DataGridView1.Columns.Item("id_pay_class").HeaderText = "服务项目"
-        DataGridView1.Columns.Item("id_pay_class").Width = "70"
-        DataGridView1.Columns.Item("id_money").HeaderText = "金额"
-        DataGridView1.Columns.Item("id_money").Width = "80"
-        DataGridView1.Columns.Item("id_zt").HeaderText = "状态"
-        DataGridView1.Columns.Item("id_zt").Width = "60"
-        DataGridView1.Columns.Item("id_user").HeaderText = "红娘"
-        DataGridView1.Columns.Item("id_user").Width = "60"
+        SetColumns()
         '得到订单记录的数量
         Dim mycn As New OleDb.OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
         Dim mycom As OleDb.OleDbCommand
@@ -230,6 +209,34 @@ Public Class order_main
         End If
         mycn.Close()
 
+    End Sub
+    ''' <summary>
+    ''' Headings and widths; every page sets them again, since under Mono a new DataSource rebuilds
+    ''' the columns.
+    ''' </summary>
+    Private Sub SetColumns()
+        '配置表头信息
+        DataGridView1.Columns.Item("id_no").HeaderText = "订单编号"
+        ' The string widths are converted to Integer by VB.
+        DataGridView1.Columns.Item("id_no").Width = "80"
+        DataGridView1.Columns.Item("id_date").HeaderText = "下单时间"
+        DataGridView1.Columns.Item("id_date").Width = "110"
+        DataGridView1.Columns.Item("id_num").HeaderText = "会员ID"
+        DataGridView1.Columns.Item("id_num").Width = "70"
+        DataGridView1.Columns.Item("id_from_date").HeaderText = "开始时间"
+        DataGridView1.Columns.Item("id_from_date").Width = "90"
+        DataGridView1.Columns.Item("id_end_date").HeaderText = "结束时间"
+        DataGridView1.Columns.Item("id_end_date").Width = "90"
+        DataGridView1.Columns.Item("id_pay").HeaderText = "支付方式"
+        DataGridView1.Columns.Item("id_pay").Width = "70"
+        DataGridView1.Columns.Item("id_pay_class").HeaderText = "服务项目"
+        DataGridView1.Columns.Item("id_pay_class").Width = "70"
+        DataGridView1.Columns.Item("id_money").HeaderText = "金额"
+        DataGridView1.Columns.Item("id_money").Width = "80"
+        DataGridView1.Columns.Item("id_zt").HeaderText = "状态"
+        DataGridView1.Columns.Item("id_zt").Width = "60"
+        DataGridView1.Columns.Item("id_user").HeaderText = "红娘"
+        DataGridView1.Columns.Item("id_user").Width = "60"
     End Sub
     ''' <summary>
     ''' 更换显示内容
@@ -566,6 +573,7 @@ Public Class order_main
             nCurrent = nCurrent - pageSize
             ToolStripLabel3.Text = pageCurrent.ToString
             DataGridView1.DataSource = gettb(selectsql, nCurrent, pageCurrent, pageSize, "members_yj")
+            SetColumns()
         End If
 
     End Sub
@@ -578,6 +586,7 @@ Public Class order_main
             pageCurrent = 1
             ToolStripLabel3.Text = pageCurrent.ToString
             DataGridView1.DataSource = gettb(selectsql, nCurrent, pageCurrent, pageSize, "members_yj")
+            SetColumns()
         End If
     End Sub
 
@@ -588,6 +597,7 @@ Public Class order_main
             nCurrent = nCurrent + pageSize
             ToolStripLabel3.Text = pageCurrent.ToString
             DataGridView1.DataSource = gettb(selectsql, nCurrent, pageCurrent, pageSize, "members_yj")
+            SetColumns()
         End If
     End Sub
 
@@ -599,6 +609,7 @@ Public Class order_main
             nCurrent = (pageCount - 1) * pageSize
             ToolStripLabel3.Text = pageCurrent.ToString
             DataGridView1.DataSource = gettb(selectsql, nCurrent, pageCurrent, pageSize, "members_yj")
+            SetColumns()
         End If
     End Sub
 

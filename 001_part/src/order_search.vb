@@ -162,6 +162,9 @@ Public Class order_search
         cn.Close()
         DateTimePicker2.Format = DateTimePickerFormat.Custom
         DateTimePicker1.Format = DateTimePickerFormat.Custom
+        ' Windows shows the short date where CustomFormat is unset; Mono shows nothing.
+        DateTimePicker2.CustomFormat = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+        DateTimePicker1.CustomFormat = DateTimePicker2.CustomFormat
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick

@@ -414,6 +414,8 @@ Public Class party_view
 
         cmb_Temp.ValueMember = "Value"
         cmb_Temp.DisplayMember = "Name"
+        ' The combo joins the grid only later; under Mono a list bound before it has a context stays empty.
+        cmb_Temp.BindingContext = Me.BindingContext
         cmb_Temp.DataSource = dt
         cmb_Temp.DropDownStyle = ComboBoxStyle.DropDownList
     End Sub

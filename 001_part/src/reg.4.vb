@@ -16,6 +16,14 @@ Partial Public Class reg
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
 
     ''' <summary>
+    ''' Mono validates every field when a form closes; Windows validates none when a dialog closes,
+    ''' so closing reg (the trial limit, 关闭窗口, the window's X) shows no field messages.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Asks first because closing discards everything entered on the form. Only a Yes answer closes
     ''' it.
     ''' </summary>
@@ -320,8 +328,11 @@ Partial Public Class reg
     Private Sub bgwLogin_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwLogin.DoWork
         Dim bw As BackgroundWorker
         bw = TryCast(sender, BackgroundWorker)
-        ToolStripProgressBar1.Value = 300
-        MemberInfo(bw)
+        ' The lists are filled on the form's own thread: Mono's controls are not thread-safe.
+        Me.Invoke(Sub()
+                      ToolStripProgressBar1.Value = 300
+                      MemberInfo(bw)
+                  End Sub)
     End Sub
 
     Private Sub bgwLogin_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwLogin.ProgressChanged
@@ -575,6 +586,9 @@ Partial Public Class reg
         cols.AddRange({"id_num", "id_date", "id_sex", "id_birth", "id_age", "id_anas", "id_star", "id_DNA", "id_eo", "id_dl_user", "id_da_date"})
         vals.AddRange({CInt(n), DateTimePicker1.Value, If(RadioButton1.Checked, "m", "f"), Format(b, "yyyy-MM-dd"), MemberAge(b), Shuxiang(b), Xingzuo(b), Wishes(Wished()), If(CheckBox17.Checked, 1, 0), Login_UserId, Now})
         RunMemberSql("insert into members_user (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(x) "?")) & ")", vals)
+        ' A photo set as default in 个人相册 before the row existed goes on it now, as 设为缺省 stores it.
+        pic_load()
+        If Button1.Enabled Then RunMemberSql("update members_user set id_photo=?,id_photo_zt=3 where id_num=?", New List(Of Object)({image_1, CInt(n)}))
         MessageBox.Show("会员档案保存成功！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.Close()
     End Sub

@@ -33,6 +33,9 @@ Public Class FinanceTests
         Assert.Equal("王芳__个人财务", person.Text)
         Assert.Equal(1, person.DataGridView2.RowCount)
         Assert.Contains("充值100.00元", person.Label1.Text)
+        person.TabControl1.SelectedIndex = 1
+        Application.DoEvents()
+        Assert.Equal("金额", person.DataGridView2.Columns("id_uu1").HeaderText)
     End Sub
 
     <Fact>

@@ -20,6 +20,15 @@ Public Class MemberListTests
     End Function
 
     <Fact>
+    Public Sub MainStoresTheRecomputedAgeAsAWholeNumber()
+        Drive.FreshDatabase()
+        Drive.Member(7, "王五", Format(Date.Today.AddYears(-31).AddDays(1), "yyyy-MM-dd"))
+        Dim f As New Main
+        f.Show()
+        Assert.Equal(1L, Harness.Scalar("select count(*) from members_user where id_age=31"))
+    End Sub
+
+    <Fact>
     Public Sub OpenMemberRecordShowsThePagedListAndOpensTheSelectedMember()
         Harness.FreshDatabase()
         AddMembers(Enumerable.Range(1001, 25).Select(Function(n) New Object() {n, "会员" & n, IIf(n Mod 2 = 0, "m", "f"), 30, 1, 4}).ToArray())

@@ -43,11 +43,33 @@ Public Class MemberRecordTests
         f.DateTimePicker2.Value = New Date(1990, 3, 25)
         f.CheckBox1.Checked = True
         f.CheckedListBox1.SetItemChecked(0, True)
+        Dim png As New IO.MemoryStream
+        Call New Bitmap(2, 2).Save(png, Imaging.ImageFormat.Png)
+        Harness.Scalar("insert into members_photo (id_num,id_class,id_sam_pic) values (1001,1,X'" & BitConverter.ToString(png.ToArray()).Replace("-", "") & "')")
         f.ToolStripButton1.PerformClick()
         Assert.Equal({"会员档案保存成功！"}, Harness.Messages)
+        Assert.Equal(3L, Harness.Scalar("select id_photo_zt from members_user where id_num=1001 and length(id_photo)>0"))
         Assert.Equal("张小红|f|1990-03-25|马|白羊|13912345678|1|1|101|10101", Harness.Scalar("select id_truename||'|'||id_sex||'|'||id_birth||'|'||id_anas||'|'||id_star||'|'||id_sj||'|'||id_mingzu||'|'||id_city1||'|'||id_city2||'|'||id_ads2 from members_user where id_num=1001"))
         Assert.StartsWith("1|20|79|0|150|189|", CStr(Harness.Scalar("select id_DNA from members_user where id_num=1001")))
         Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub RegClosesAtTheTrialLimitAndSavesNothing()
+        Members("with recursive n(x) as (select 1 union all select x+1 from n where x<101) insert into members_user (id_num) select x from n")
+        Dim thrown As Exception = Nothing
+        Dim record As Threading.ThreadExceptionEventHandler = Sub(o, ev) thrown = ev.Exception
+        AddHandler Application.ThreadException, record
+        Try
+            Dim f As New reg
+            Shown(f, f.bgwLogin)
+            Assert.True(Harness.WaitFor(Function() f.IsDisposed, 2000))
+            Assert.Null(thrown)
+        Finally
+            RemoveHandler Application.ThreadException, record
+        End Try
+        Assert.Equal({"试用版软件只能添加100个用户，请删除会员后再添加！"}, Harness.Messages)
+        Assert.Equal(101L, Harness.Scalar("select count(*) from members_user"))
     End Sub
 
     <Fact>

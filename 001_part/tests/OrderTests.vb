@@ -64,8 +64,10 @@ Public Class OrderTests
         Dim size As Integer = If(f.Height <= 600, 14, 20)
         Pick(f, Nothing, "root0")
         Assert.Equal({"28", "1", CStr(Math.Ceiling(28 / size))}, {f.ToolStripLabel1.Text, f.ToolStripLabel3.Text, f.ToolStripLabel4.Text})
+        Dim pay As Object = f.DataGridView1.Rows(0).Cells("id_pay").FormattedValue
         f.ToolStripButton3.PerformClick()
         Assert.Equal(Math.Min(size, 28 - size), f.DataGridView1.RowCount)
+        Assert.Equal({"支付方式", pay}, {f.DataGridView1.Columns("id_pay").HeaderText, f.DataGridView1.Rows(0).Cells("id_pay").FormattedValue})
         f.ToolStripButton4.PerformClick()
         Assert.Equal(28 - (CInt(Math.Ceiling(28 / size)) - 1) * size, f.DataGridView1.RowCount)
         f.ToolStripButton2.PerformClick()

@@ -90,6 +90,18 @@ Public Class PartyTests
     End Sub
 
     <Fact>
+    Public Sub ViewStoresTheReasonPickedOverTheCell()
+        Parties()
+        Dim v As New party_view(1)
+        v.Show()
+        v.DataGridView1.CurrentCell = v.DataGridView1.Rows(0).Cells(5)
+        Dim reasons As ComboBox = v.DataGridView1.Controls.OfType(Of ComboBox)().Single()
+        Assert.Equal(3, reasons.Items.Count)
+        reasons.SelectedIndex = 1
+        Assert.Equal("系电话无效", Harness.Scalar("select id_reason from members_partyxx where id=" & CInt(v.DataGridView1.Rows(0).Cells("id").Value)))
+    End Sub
+
+    <Fact>
     Public Sub ActivityStatisticsGiveEachCountWithItsShareAndScopeOpens()
         Parties()
         Dim v As New party_view(1)

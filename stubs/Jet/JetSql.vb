@@ -324,6 +324,42 @@ Namespace Global.System.Data.OleDb
             toks(part(part.Count - 1)).Text &= " COLLATE NOCASE"
         End Sub
 
+        ' Jet keeps only whole numbers in an Integer or Long column, a half rounded to even as
+        ' ToJetLong does; SQLite keeps a fraction there. Two triggers a table round what an insert or
+        ' an update leaves in such a column. They are made anew whenever the schema changes.
+        Friend Shared Sub AddLongTriggers(c As Mono.Data.Sqlite.SqliteConnection)
+            Dim tables As New List(Of String)
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = "SELECT name FROM sqlite_master WHERE type='table' AND substr(name,1,7)<>'sqlite_'"
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        tables.Add(r.GetString(0))
+                    End While
+                End Using
+                For Each t In tables
+                    Dim cols As New List(Of String)
+                    cmd.CommandText = "SELECT name, type FROM pragma_table_info(@t)"
+                    cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter("@t", t))
+                    Using r = cmd.ExecuteReader()
+                        While r.Read()
+                            If KindOf(r.GetString(1)) = JetColKind.Int Then cols.Add("""" & r.GetString(0).Replace("""", """""") & """")
+                        End While
+                    End Using
+                    cmd.Parameters.Clear()
+                    Dim q = """" & t.Replace("""", """""") & """"
+                    Dim sql = ""
+                    For Each e In {"INSERT", "UPDATE"}
+                        Dim name = """jet_long_" & e & "_" & t.Replace("""", """""") & """"
+                        sql &= "DROP TRIGGER IF EXISTS " & name & ";"
+                        If cols.Count > 0 Then sql &= "CREATE TRIGGER " & name & " AFTER " & e & " ON " & q & " WHEN " & String.Join(" OR ", cols.Select(Function(x) "typeof(NEW." & x & ")='real'")) _
+                            & " BEGIN UPDATE " & q & " SET " & String.Join(", ", cols.Select(Function(x) x & "=CASE WHEN typeof(" & x & ")<>'real' THEN " & x & " WHEN abs(" & x & "-CAST(" & x & " AS INTEGER))=0.5 THEN CAST(2*round(" & x & "/2.0) AS INTEGER) ELSE CAST(round(" & x & ") AS INTEGER) END")) & " WHERE rowid=NEW.rowid; END;"
+                    Next
+                    cmd.CommandText = sql
+                    cmd.ExecuteNonQuery()
+                Next
+            End Using
+        End Sub
+
         Private Shared _registered As Boolean
 
         Friend Shared Sub RegisterFunctions()

@@ -87,7 +87,9 @@ Namespace Global.System.Data.OleDb
             Dim noop As Boolean
             Using c = BuildCommand(noop)
                 If noop Then Return 0
-                Return c.ExecuteNonQuery()
+                Dim n = c.ExecuteNonQuery()
+                If Text.RegularExpressions.Regex.IsMatch(c.CommandText, "^\s*(CREATE|ALTER)\s+TABLE\b", Text.RegularExpressions.RegexOptions.IgnoreCase) Then JetSql.AddLongTriggers(_connection.Inner)
+                Return n
             End Using
         End Function
 

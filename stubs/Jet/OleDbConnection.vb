@@ -163,6 +163,7 @@ Namespace Global.System.Data.OleDb
                             cmd.ExecuteNonQuery()
                             cmd.CommandText = JetSql.AddNoCase(IO.File.ReadAllText(script))
                             cmd.ExecuteNonQuery()
+                            JetSql.AddLongTriggers(c)
                         End Using
                     End Using
                     IO.File.Move(temp, path)
