@@ -42,6 +42,7 @@ Public Class DataGridViewPrinter
     ''' Draws the next page; True while more pages remain.
     ''' </summary>
     Public Function DrawDataGridView(ByVal g As Graphics) As Boolean
+        PrintTextUnits(g, doc)
         Dim ps As PageSettings = doc.DefaultPageSettings
         Dim left As Integer = ps.Margins.Left
         Dim top As Integer = ps.Margins.Top

@@ -78,6 +78,24 @@ Module Module1
         form.SetBounds(CInt(Screen.GetBounds(form).Width / 2 - form.Width / 2), CInt(Screen.GetBounds(form).Height / 2 - form.Height / 2), form.Width, form.Height, BoundsSpecified.Location)
     End Sub
 
+    '打印预览的打印按钮在默认打印机上打印：Mono 的按钮（Tag 0）只写 "do print here"，且文档仍挂着预览的 PrintController
+    Public Sub PreviewPrintButton(ByVal dlg As PrintPreviewDialog)
+        Dim bar As ToolBar = TryCast(dlg.Controls(0), ToolBar)
+        If bar Is Nothing Then Return
+        AddHandler bar.ButtonClick, Sub(s, e)
+                                        If Not Equals(e.Button.Tag, 0) Then Return
+                                        dlg.Document.PrintController = New Drawing.Printing.StandardPrintController
+                                        dlg.Document.Print()
+                                    End Sub
+    End Sub
+
+    'Mono 在打印机上按“点”摆放文字（线条按 1/100 英寸），文字因而偏出、被裁掉：改以点为单位并缩放 0.72
+    Public Sub PrintTextUnits(ByVal g As Graphics, ByVal doc As Drawing.Printing.PrintDocument)
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse doc.PrintController.IsPreview Then Return
+        g.PageUnit = GraphicsUnit.Point
+        g.ScaleTransform(0.72F, 0.72F)
+    End Sub
+
     '删除path指定的图片文件
     Public Function FilePicDelete(ByVal path As String) As Boolean
         Dim bSuccess As Boolean = False

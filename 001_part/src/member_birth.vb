@@ -675,6 +675,7 @@ Public Class member_birth
             If SetupThePrinting() Then '如果已对页面设置
                 Dim MyPrintPreviewDialog As PrintPreviewDialog = New PrintPreviewDialog
                 MyPrintPreviewDialog.Document = PrintDocument1
+                PreviewPrintButton(MyPrintPreviewDialog)
                 MyPrintPreviewDialog.ShowDialog()
             End If
         Else '如果没有打印权限

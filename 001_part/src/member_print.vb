@@ -13,6 +13,7 @@ Public Class member_print
 
     Public Sub New(ByVal id_num As Integer)
         InitializeComponent()
+        PreviewPrintButton(Me)
         Me.id_num = id_num
     End Sub
 
@@ -23,6 +24,7 @@ Public Class member_print
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PrintTextUnits(e.Graphics, PrintDocument1)
         DrawSheet(e.Graphics, e.MarginBounds, title, rows, statement)
     End Sub
 
@@ -46,7 +48,7 @@ Public Class member_print
         rs.Close()
         cmd = New OleDb.OleDbCommand("select u.*,(select id_name from mingzu where id_num=u.id_mingzu) as n_mingzu,(select id_name from whz_edu where id=u.id_edu) as n_edu," & _
             "(select id_name from whz_work where id=u.id_work) as n_work,(select id_name from whz_money where id=u.id_money) as n_money," & _
-            "(select id_name from whz_house where id=u.id_house) as n_house,(select id_name from whz_child where id=u.id_child) as n_child from members_user as u where u.id_num=?", conn)
+            "(select id_name from whz_house where id=u.id_house) as n_house,(select id_name from whz_child where id=u.id_child) as n_child,(select id_name from whz_city where id=u.id_city) as n_city from members_user as u where u.id_num=?", conn)
         cmd.Parameters.AddWithValue("@id_num", id_num)
         rs = cmd.ExecuteReader
         If rs.Read Then
@@ -55,11 +57,11 @@ Public Class member_print
             If full Then rows.Add({"真实姓名", v("id_truename"), "性别", basic.GetSx_sex(rs("id_sex"))}) Else rows.Add({"性别", basic.GetSx_sex(rs("id_sex")), "婚姻状况", basic.GetSx_mar(rs("id_mar"))})
             rows.Add({"出生日期", v("id_birth"), "年龄", v("id_age")})
             rows.Add({"身高", v("id_high"), "体重", v("id_weight")})
-            If full Then rows.Add({"民族", v("n_mingzu"), "婚姻状况", basic.GetSx_mar(rs("id_mar"))}) Else rows.Add({"民族", v("n_mingzu"), "居住地", v("id_city")})
+            If full Then rows.Add({"民族", v("n_mingzu"), "婚姻状况", basic.GetSx_mar(rs("id_mar"))}) Else rows.Add({"民族", v("n_mingzu"), "居住地", v("n_city")})
             rows.Add({"学历", v("n_edu"), "职业", v("n_work")})
             rows.Add({"月收入", v("n_money"), "住房情况", v("n_house")})
             If full Then
-                rows.Add({"居住地", v("id_city"), "子女情况", v("n_child")})
+                rows.Add({"居住地", v("n_city"), "子女情况", v("n_child")})
                 rows.Add({"固定号码", v("id_tel"), "手机", v("id_sj")})
                 rows.Add({"QQ号码", v("id_qq"), "邮箱", v("id_email")})
                 rows.Add({"证件号码", v("id_card"), "所在单位", v("id_company")})

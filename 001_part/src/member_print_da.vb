@@ -11,6 +11,7 @@ Public Class member_print_da
 
     Public Sub New(ByVal id_num As Integer)
         InitializeComponent()
+        PreviewPrintButton(Me)
         Me.id_num = id_num
     End Sub
 
@@ -19,6 +20,7 @@ Public Class member_print_da
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        PrintTextUnits(e.Graphics, PrintDocument1)
         member_print.DrawSheet(e.Graphics, e.MarginBounds, title, rows, "")
     End Sub
 End Class
