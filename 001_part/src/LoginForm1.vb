@@ -234,6 +234,7 @@ Public Class LoginForm1
                 t = New Thread(AddressOf ProcUpdate)
                 t.Start()
                 Label1.Visible = True
+                Label1.BringToFront()
                 OK.Enabled = False
             Else
                 OK.Enabled = True

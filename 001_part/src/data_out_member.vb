@@ -242,7 +242,7 @@ Public Class data_out_member
                         Clipboard.SetDataObject(DataGridView1.GetClipboardContent())
                         Dim cpdata As IDataObject = Clipboard.GetDataObject()
                         cpdata.GetDataPresent(DataFormats.Text)
-                        System.IO.File.WriteAllText(SaveFileDialog1.FileName, cpdata.GetData(DataFormats.Text))
+                        System.IO.File.WriteAllText(SaveFileDialog1.FileName, cpdata.GetData(DataFormats.UnicodeText))
                         MessageBox.Show("文本文件导出成功！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     End If
                 End If

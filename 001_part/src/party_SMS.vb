@@ -90,6 +90,7 @@ Public Class party_SMS
                     End If
                     Mycon.Close()
                     For rj = 0 To rt
+                        If DataGridView1.Rows(rj).IsNewRow Then Exit For
                         ' A cloned DataGridViewRow carries no cell values, so they are copied one
                         ' by one below. The copy must be taken before the RemoveAt further down,
                         ' while index rj still points at this participant.

@@ -135,6 +135,18 @@ Public Class MaintenanceTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TextExportHoldsTheChineseName()
+        Harness.FreshDatabase()
+        AddMember(101, "张三", "13800000001")
+        Dim file As String = Path.Combine(Temp, "members.txt")
+        Dim f As New data_out_member
+        f.Show()
+        Export(f.RadioButton3, f, file)
+        Assert.Equal({"文本文件导出成功！"}, Harness.Messages)
+        Assert.Contains("张三" & vbTab & "13800000001", IO.File.ReadAllText(file))
+    End Sub
+
     ''' <summary>
     ''' Runs the action with the update service stand-in on port 8766 offering version and the file
     ''' update9/readme.txt, and the program's ServerUrl pointed at it; puts everything back after.
