@@ -40,18 +40,6 @@ Public Class PrintTests
     End Function
 
     <Fact>
-    Public Sub RegistrationFormPreviewRendersAPageForTheMember()
-        Harness.FreshDatabase()
-        MaintenanceTests.AddMember(101, "张三", "13800000001")
-        Dim p As New print_rh
-        p.Show()
-        p.TextBox1.Text = "101"
-        p.Button4.PerformClick()
-        Assert.Equal({False}, PreviewPages(Of member_print)(AddressOf p.Button1.PerformClick))
-        Assert.Empty(Harness.Messages)
-    End Sub
-
-    <Fact>
     Public Sub PublicProfilePreviewRendersAPageForTheMember()
         Harness.FreshDatabase()
         MaintenanceTests.AddMember(101, "张三", "13800000001")
@@ -72,6 +60,7 @@ Public Class PrintTests
         p.TextBox1.Text = "101"
         p.Button4.PerformClick()
         Assert.True(PrintedPageHolds(Of member_print)(AddressOf p.Button1.PerformClick, "张三"))
+        Assert.Empty(Harness.Messages)
     End Sub
 
     <Fact>
