@@ -76,7 +76,7 @@ Namespace Global.ADOX
             Dim inlineKey = False
             Dim defs As New List(Of String)
             For Each col In Columns.Items
-                Dim def = Quote(col.Name) & " "
+                Dim def = Global.System.Data.OleDb.JetSql.Quote(col.Name) & " "
                 Dim isKey = primary.Contains(col.Name, StringComparer.OrdinalIgnoreCase)
                 If col.AutoIncrement AndAlso Not inlineKey AndAlso (primary.Count = 0 OrElse (primary.Count = 1 AndAlso isKey)) Then
                     def &= "INTEGER PRIMARY KEY AUTOINCREMENT"
@@ -94,12 +94,8 @@ Namespace Global.ADOX
                 End If
                 defs.Add(def)
             Next
-            If primary.Count > 0 AndAlso Not inlineKey Then defs.Add("PRIMARY KEY (" & String.Join(", ", primary.Select(AddressOf Quote)) & ")")
-            Return "CREATE TABLE " & Quote(Name) & " (" & String.Join(", ", defs) & ")"
-        End Function
-
-        Private Shared Function Quote(name As String) As String
-            Return """" & name.Replace("""", """""") & """"
+            If primary.Count > 0 AndAlso Not inlineKey Then defs.Add("PRIMARY KEY (" & String.Join(", ", primary.Select(AddressOf Global.System.Data.OleDb.JetSql.Quote)) & ")")
+            Return "CREATE TABLE " & Global.System.Data.OleDb.JetSql.Quote(Name) & " (" & String.Join(", ", defs) & ")"
         End Function
     End Class
 

@@ -219,6 +219,10 @@ Namespace Global.System.Data.OleDb
             Return t.Kind = JetTokKind.Word AndAlso String.Equals(t.Text, word, StringComparison.OrdinalIgnoreCase)
         End Function
 
+        Friend Shared Function Quote(name As String) As String
+            Return """" & name.Replace("""", """""") & """"
+        End Function
+
         Private Shared Function Unquote(name As String) As String
             If name.Length >= 2 AndAlso ("""`[".IndexOf(name(0)) >= 0) Then Return name.Substring(1, name.Length - 2)
             Return name
@@ -342,14 +346,14 @@ Namespace Global.System.Data.OleDb
                     cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter("@t", t))
                     Using r = cmd.ExecuteReader()
                         While r.Read()
-                            If KindOf(r.GetString(1)) = JetColKind.Int Then cols.Add("""" & r.GetString(0).Replace("""", """""") & """")
+                            If KindOf(r.GetString(1)) = JetColKind.Int Then cols.Add(Quote(r.GetString(0)))
                         End While
                     End Using
                     cmd.Parameters.Clear()
-                    Dim q = """" & t.Replace("""", """""") & """"
+                    Dim q = Quote(t)
                     Dim sql = ""
                     For Each e In {"INSERT", "UPDATE"}
-                        Dim name = """jet_long_" & e & "_" & t.Replace("""", """""") & """"
+                        Dim name = Quote("jet_long_" & e & "_" & t)
                         sql &= "DROP TRIGGER IF EXISTS " & name & ";"
                         If cols.Count > 0 Then sql &= "CREATE TRIGGER " & name & " AFTER " & e & " ON " & q & " WHEN " & String.Join(" OR ", cols.Select(Function(x) "typeof(NEW." & x & ")='real'")) _
                             & " BEGIN UPDATE " & q & " SET " & String.Join(", ", cols.Select(Function(x) x & "=CASE WHEN typeof(" & x & ")<>'real' THEN " & x & " WHEN abs(" & x & "-CAST(" & x & " AS INTEGER))=0.5 THEN CAST(2*round(" & x & "/2.0) AS INTEGER) ELSE CAST(round(" & x & ") AS INTEGER) END")) & " WHERE rowid=NEW.rowid; END;"
