@@ -94,6 +94,10 @@ Public Class Cam
     Private Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Long) As Boolean
     End Function
 
+    <DllImport("User32.dll")> _
+    Private Shared Function DestroyWindow(ByVal hWnd As IntPtr) As Boolean
+    End Function
+
     '变量声明 '
     Private hWndC As IntPtr
     Private bStat As Boolean = False
@@ -158,6 +162,7 @@ Public Class Cam
     Public Sub [Stop]()
         ' This disconnects the driver and clears bStat so Start can run again.
         SendMessage(hWndC, WM_CAP_DRIVER_DISCONNECT, 0, 0)
+        DestroyWindow(hWndC)
         bStat = False 'no longer running 
     End Sub
 
@@ -167,6 +172,7 @@ Public Class Cam
         ' Long, hence ToInt64.
         Dim lpwstr As IntPtr = Marshal.StringToHGlobalAnsi(path)
         SendMessage(hWndC, WM_CAP_SAVEDIB, 0, lpwstr.ToInt64)
+        Marshal.FreeHGlobal(lpwstr)
     End Sub
 
     '拍摄视频 '
@@ -175,6 +181,7 @@ Public Class Cam
         ' The capture file must be set before the sequence starts, because WM_CAP_SEQUENCE streams
         ' into whichever file is set at that moment.
         SendMessage(hWndC, WM_CAP_FILE_SET_CAPTURE_FILEA, 0, lpwstr.ToInt64)
+        Marshal.FreeHGlobal(lpwstr)
         SendMessage(hWndC, WM_CAP_SEQUENCE, 0, 0)
     End Sub
 
