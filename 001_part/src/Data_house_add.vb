@@ -26,7 +26,8 @@ Public Class data_house_add
             Dim MyOrder As Integer = 0
             Dim MyMaxId As Integer = 0
             Dim MyCommand As OleDbCommand
-            Dim MyDataReader As OleDbDataReader
+            Dim MyDataReader As OleDbDataReader = Nothing
+            Try
             DNSConnection.Open()
             SQL = "select max(id_order) from whz_house"
             MyCommand = New OleDbCommand(SQL, DNSConnection)
@@ -63,11 +64,15 @@ Public Class data_house_add
             MyCommand.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
             MyCommand.Parameters("@id").Value = MyMaxId
             MyCommand.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-            MyCommand.Parameters("@id_name").Value = TextBox1.Text
+            MyCommand.Parameters("@id_name").Value = TempName
             MyCommand.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
             MyCommand.Parameters("@id_order").Value = MyOrder
             MyCommand.ExecuteNonQuery()
             DNSConnection.Close()
+            Finally
+                If MyDataReader IsNot Nothing Then MyDataReader.Close()
+                DNSConnection.Dispose()
+            End Try
             Me.Close()
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
