@@ -64,7 +64,7 @@ Public Class data_house_edit
             cmd = New OleDbCommand(SQL, DNSConnection)
             ' Parameters bind by position, so @id_name must be added before @id to match the SQL.
             cmd.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-            cmd.Parameters("@id_name").Value = TextBox1.Text
+            cmd.Parameters("@id_name").Value = MyStr
             cmd.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
             cmd.Parameters("@id").Value = MemberId
             ' An id that matches no row updates nothing, yet the dialog still closes with OK.
