@@ -35,6 +35,7 @@ Public Class LoginForm1
         Dim strSQL As String = ""
         Dim md5str As String = MD5(PasswordTextBox.Text, 32)
 
+        Try
         conn.Open()
         strSQL = "select * from members_admin where admin_name=@admin_name and admin_psd=@admin_psd and id_zt=1"
         Dim cmd As New OleDbCommand(strSQL, conn)
@@ -105,7 +106,9 @@ Public Class LoginForm1
             MessageBox.Show("无效的密码，请重试!", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             UsernameTextBox.Focus()
         End If
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
 
     Public Sub UpdateConfig(ByVal key As String, ByVal value As String)
@@ -178,8 +181,9 @@ Public Class LoginForm1
         Try
             If t.ThreadState = System.Threading.ThreadState.Running Or t.ThreadState = System.Threading.ThreadState.WaitSleepJoin Then
                 e.Cancel = True
+            Else
+                Dispose()
             End If
-            Dispose()
         Catch ex As Exception
 
         End Try
@@ -230,6 +234,7 @@ Public Class LoginForm1
             If PingReply.Status = IPStatus.Success Then
                 If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
                     Me.Dispose()
+                    Exit Sub
                 End If
                 t = New Thread(AddressOf ProcUpdate)
                 t.Start()
@@ -260,12 +265,12 @@ Public Class LoginForm1
             StrLocalVer = Config.VER
             StrServerVer = ws.ServerVer()
             InitUi()
-            Me.Refresh()
+            Me.Invoke(New dd(AddressOf Me.Refresh))
 
             '休息两秒钟
             Thread.Sleep(2000)
-            If StrLocalVer < StrServerVer Then
-                OK.Enabled = False
+            If New Version(StrLocalVer).CompareTo(New Version(StrServerVer)) < 0 Then
+                SetUi(False, False)
                 Dim backupdb As String = Application.StartupPath & "\bak\mydb.mdb"
                 Dim usedb As String = Application.StartupPath & "\database\mydb.mdb"
                 If File.Exists(backupdb) Then
@@ -274,7 +279,7 @@ Public Class LoginForm1
                 If File.Exists(usedb) Then
                     File.Copy(usedb, backupdb)
                 End If
-                pb.Visible = True
+                SetUi(False, True)
 
                 Files = ws.NewFileFiles()
                 If Not Files Is Nothing Then
@@ -292,8 +297,7 @@ Public Class LoginForm1
 
                 startExe()
             Else
-                OK.Enabled = True
-                pb.Visible = False
+                SetUi(True, False)
                 If Label1.InvokeRequired Then
                     Dim d As New delagateSetText(AddressOf w)
                     Dim arg(0) As Object
@@ -311,6 +315,8 @@ Public Class LoginForm1
 
     Private Delegate Sub dd()
     Private Delegate Sub delagateSetText(ByVal t As String)
+    Private Delegate Sub delagateSetUi(ByVal okEnabled As Boolean, ByVal pbVisible As Boolean)
+    Private Delegate Sub delagateSetProgress(ByVal max As Integer, ByVal value As Integer)
 
     Sub startExe()
         Dim exe As String = Application.StartupPath & "\setup.exe"
@@ -355,8 +361,7 @@ Public Class LoginForm1
             request.CookieContainer = New CookieContainer
             Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
             FileSize = response.ContentLength
-            pb.Minimum = 0
-            pb.Maximum = response.ContentLength
+            SetProgress(response.ContentLength, 0)
             Dim stream As New FileStream(LocalFile, FileMode.Create)
             r = New BinaryReader(response.GetResponseStream())
             writer = New BinaryWriter(stream)
@@ -364,13 +369,13 @@ Public Class LoginForm1
             Do While (readCount > 0)
                 offset += readCount
                 writeCount += readCount
-                pb.Value = writeCount
+                SetProgress(FileSize, writeCount)
                 writer.Write(buffer, 0, readCount)
                 readCount = r.Read(buffer, 0, buffer.Length)
                 Me.w("进度：" & (writeCount / FileSize).ToString("p"))
             Loop
         Catch ex As Exception
-            MsgBox(ex.Message & Url)
+            Throw New IOException(ex.Message & Url, ex)
         Finally
             If Not writer Is Nothing Then
                 writer.Close()
@@ -385,7 +390,30 @@ Public Class LoginForm1
         w("联系服务器。检测更新中。。。")
     End Sub
     Sub w(ByVal StrInfo As String)
-        Label1.Text = StrInfo
+        If Label1.InvokeRequired Then
+            Label1.Invoke(New delagateSetText(AddressOf w), StrInfo)
+        Else
+            Label1.Text = StrInfo
+        End If
+    End Sub
+
+    Private Sub SetUi(ByVal okEnabled As Boolean, ByVal pbVisible As Boolean)
+        If Me.InvokeRequired Then
+            Me.Invoke(New delagateSetUi(AddressOf SetUi), okEnabled, pbVisible)
+        Else
+            OK.Enabled = okEnabled
+            pb.Visible = pbVisible
+        End If
+    End Sub
+
+    Private Sub SetProgress(ByVal max As Integer, ByVal value As Integer)
+        If pb.InvokeRequired Then
+            pb.Invoke(New delagateSetProgress(AddressOf SetProgress), max, value)
+        Else
+            pb.Minimum = 0
+            pb.Maximum = max
+            pb.Value = value
+        End If
     End Sub
 
 End Class
