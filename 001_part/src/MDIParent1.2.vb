@@ -89,6 +89,7 @@ Partial Public Class MDIParent1
         Try
 
 
+            a4 = 0
             If System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable = True Then
                 Dim smss As New 婚介管理系统.com._jalvobex.sms.SmsService()
                 conn.Open()
@@ -115,6 +116,8 @@ Partial Public Class MDIParent1
             End If
         Catch ex As Exception
 
+        Finally
+            conn.Close()
         End Try
 
 
