@@ -125,18 +125,23 @@ Partial Public Class MDIParent1
 
         ' Opened only after the list is shown. If opening fails, the exception leaves the list
         ' open and the editor is never reached.
-        connection.Open()
-        count_query = "select count(*) from members_yj"
-        Dim command1 As New OleDbCommand(count_query, connection)
-        Dim yjreader As OleDbDataReader = command1.ExecuteReader
-        ' count(*) yields a single row. If no row were read, yjcount would stay 0 and the
-        ' empty-table message would show.
-        If yjreader.Read Then
-            yjcount = CInt(yjreader.Item(0))
-        End If
-        ' Closed before the modal editor opens, so the connection is not held while that dialog is
-        ' up.
-        connection.Close()
+        Try
+            connection.Open()
+            count_query = "select count(*) from members_yj"
+            Using command1 As New OleDbCommand(count_query, connection)
+                Using yjreader As OleDbDataReader = command1.ExecuteReader
+                    ' count(*) yields a single row. If no row were read, yjcount would stay 0 and the
+                    ' empty-table message would show.
+                    If yjreader.Read Then
+                        yjcount = CInt(yjreader.Item(0))
+                    End If
+                End Using
+            End Using
+        Finally
+            ' Closed before the modal editor opens, so the connection is not held while that dialog is
+            ' up.
+            connection.Close()
+        End Try
 
         If yjcount = 0 Then
             MessageBox.Show("数据库中无数据", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
