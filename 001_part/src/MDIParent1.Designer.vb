@@ -147,7 +147,7 @@ Partial Class MDIParent1
         '
         Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.EditMenu, Me.订单OToolStripMenuItem, Me.ViewMenu, Me.短信ToolStripMenuItem, Me.财务SToolStripMenuItem, Me.ToolsMenu, Me.WindowsMenu, Me.HelpMenu, Me.窗口ToolStripMenuItem, Me.帮助HToolStripMenuItem})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
-        Me.MenuStrip.MdiWindowListItem = Me.WindowsMenu
+        Me.MenuStrip.MdiWindowListItem = Me.窗口ToolStripMenuItem
         Me.MenuStrip.Name = "MenuStrip"
         Me.MenuStrip.Size = New System.Drawing.Size(866, 24)
         Me.MenuStrip.TabIndex = 5
@@ -165,7 +165,7 @@ Partial Class MDIParent1
         '
         Me.NewToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Black
         Me.NewToolStripMenuItem.Name = "NewToolStripMenuItem"
-        Me.NewToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.NewToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
         Me.NewToolStripMenuItem.ShowShortcutKeys = False
         Me.NewToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
         Me.NewToolStripMenuItem.Text = "操作导航(&W)"
