@@ -1226,6 +1226,7 @@ Partial Class MemberInfo
         'DateTimePicker3
         '
         Me.DateTimePicker3.CustomFormat = "yyyy-MM-dd HH:mm:ss"
+        Me.DateTimePicker3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker3.Location = New System.Drawing.Point(84, 65)
         Me.DateTimePicker3.Name = "DateTimePicker3"
         Me.DateTimePicker3.ShowUpDown = True
@@ -1235,6 +1236,7 @@ Partial Class MemberInfo
         'DateTimePicker4
         '
         Me.DateTimePicker4.CustomFormat = "yyyy-MM-dd HH:mm:ss"
+        Me.DateTimePicker4.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker4.Location = New System.Drawing.Point(234, 65)
         Me.DateTimePicker4.Name = "DateTimePicker4"
         Me.DateTimePicker4.ShowUpDown = True
