@@ -27,11 +27,13 @@ Public Class SMS_Money
                 sms_psd = ""
                 strsql = ""
                 Dim sms_biztype As Integer = 0
+                Using myconn
                 myconn.Open()
 
                 strsql = "select SMS_UserID,SMS_Psd,SMS_SubNumber,SMS_BizType,SMS_Update_userID from members_system where id=1"
                 mycmd = New OleDbCommand(strsql, myconn)
                 mydr = mycmd.ExecuteReader()
+                Using mydr
                 If mydr.Read Then
                     ' A null column keeps its empty string or 0 default, and that default is still
                     ' sent to the service.
@@ -45,7 +47,9 @@ Public Class SMS_Money
                     Else : sms_biztype = mydr(3)
                     End If
                 End If
+                End Using
                 myconn.Close()
+                End Using
                 Dim sms As New com._jalvobex.sms.SmsService
                 RData = sms.GetBalance(sms_userid, sms_psd, sms_biztype)
                 Me.Label2.Text = RData
