@@ -5,6 +5,7 @@ Imports System.Net.NetworkInformation
 
 Public Class SMS_Recevie
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim conn As OleDbConnection = Nothing
         Try
             ' This only shows that some network interface is up, not that the SMS gateway can be
             ' reached.
@@ -13,7 +14,6 @@ Public Class SMS_Recevie
                 Dim dtRow As Integer
                 Dim DataRowNO As Integer
                 Dim timer1 As System.Timers.Timer
-                Dim conn As OleDbConnection
                 conn = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
                 Dim sql As String = ""
                 Dim msgid As String = ""
@@ -54,12 +54,13 @@ Public Class SMS_Recevie
                 DataGridView1.AllowUserToAddRows = True
 
                 ' Button1 stays disabled until this timer elapses, 15000 ms or 15 s. AutoReset is
-                ' left at its default, so Elapsed keeps firing every 15 s, and each click creates
-                ' another timer.
+                ' off, so Elapsed fires once and OnTimedEvent disposes the timer.
                 timer1 = New System.Timers.Timer()
+                timer1.AutoReset = False
+                timer1.SynchronizingObject = Me
                 AddHandler timer1.Elapsed, AddressOf OnTimedEvent
-                ' Elapsed runs on a thread-pool thread, so OnTimedEvent touches Button1 off the UI
-                ' thread. This line turns off the check that would otherwise throw there.
+                ' SynchronizingObject marshals Elapsed onto the UI thread. This line turns off the
+                ' cross-thread check for the form.
                 CheckForIllegalCrossThreadCalls = False   '允许调用跨线程调用控件
                 timer1.Interval = 15000
                 timer1.Enabled = True
@@ -129,6 +130,8 @@ Public Class SMS_Recevie
             End If
         Catch ex As Exception
             MessageBox.Show("短信接收出错，请联系管理员！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            If conn IsNot Nothing Then conn.Close()
         End Try
 
     End Sub
@@ -136,6 +139,7 @@ Public Class SMS_Recevie
     Public Sub OnTimedEvent(ByVal source As Object, ByVal e As System.Timers.ElapsedEventArgs)
         Me.Button1.Enabled = True
         Me.Button1.FlatStyle = FlatStyle.Standard
+        CType(source, System.Timers.Timer).Dispose()
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
@@ -150,9 +154,10 @@ Public Class SMS_Recevie
 
 
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-        Dim brush As SolidBrush = New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
-        ' Draws a 1-based row number into the row header, offset 10 px right and 4 px down.
-        e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture()), Me.DataGridView1.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        Using brush As SolidBrush = New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+            ' Draws a 1-based row number into the row header, offset 10 px right and 4 px down.
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture()), Me.DataGridView1.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        End Using
     End Sub
 
     Private Sub SMS_Recevie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -250,8 +255,9 @@ Public Class SMS_Recevie
 
 
     Private Sub DataGridView2_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView2.RowPostPaint
-        Dim brush As SolidBrush = New SolidBrush(Me.DataGridView2.RowHeadersDefaultCellStyle.ForeColor)
-        e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture()), Me.DataGridView2.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        Using brush As SolidBrush = New SolidBrush(Me.DataGridView2.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture()), Me.DataGridView2.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        End Using
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
