@@ -21,11 +21,12 @@ Public Class SMS_SendMessage
 
     '短信
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim conn As OleDbConnection = Nothing
         Try
             ' GetIsNetworkAvailable only reports whether some network interface is up. It does not
             ' show that the SMS service can be reached.
             If System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable Then
-                Dim conn As OleDbConnection = New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+                conn = New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
                 Dim Sql As String = ""
                 Dim result As DialogResult = MessageBox.Show("确定要发送短信吗？", "红豆婚介管理软件", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If result = DialogResult.Yes Then
@@ -40,7 +41,7 @@ Public Class SMS_SendMessage
                     End If
 
                     ' Disabled while the send runs so a second click cannot start another send.
-                    ' The balance check and the end of the send both turn it back on.
+                    ' The balance check, the end of the send and the error handler turn it back on.
                     Button1.Enabled = False
                     Button1.FlatStyle = FlatStyle.Flat
 
@@ -200,6 +201,10 @@ Public Class SMS_SendMessage
             End If
         Catch ex As Exception
             MessageBox.Show("短信发送出错，请联系管理员！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            Button1.Enabled = True
+            Button1.FlatStyle = FlatStyle.Standard
+        Finally
+            If conn IsNot Nothing Then conn.Close()
         End Try
     End Sub
 
@@ -236,9 +241,9 @@ Public Class SMS_SendMessage
         Cmd = New OleDbCommand(Sql, con)
         Dr = Cmd.ExecuteReader
         If Dr.Read Then
-            TextBox1.Text = Dr(0)
-            TextBox2.Text = Dr(1)
-            TextBox4.Text = Dr(2)
+            TextBox1.Text = Dr(0).ToString()
+            TextBox2.Text = Dr(1).ToString()
+            TextBox4.Text = Dr(2).ToString()
         End If
         con.Close()
     End Sub
