@@ -44,6 +44,7 @@ Public Class SMS_SetUp
                         Exit Sub
                     End If
                     MyConnection_select.Open()
+                    Try
                     ' OLE DB binds parameters by position, not by name, so the Add calls below
                     ' must follow the order of the placeholders in this statement.
                     sqlStr = "update members_system set SMS_Update_userID=@SMS_Update_userID,SMS_UserID=@SMS_UserID,SMS_Psd=@SMS_Psd,SMS_SubNumber=@SMS_SubNumber,SMS_BizType=@SMS_BizType,SMS_uu=@SMS_uu where id=1"
@@ -63,7 +64,9 @@ Public Class SMS_SetUp
                     myCommand_select.Parameters.Add(New System.Data.OleDb.OleDbParameter("@SMS_uu", System.Data.OleDb.OleDbType.Double))
                     myCommand_select.Parameters("@SMS_uu").Value = TextBox5.Text
                     myCommand_select.ExecuteNonQuery()
+                    Finally
                     MyConnection_select.Close()
+                    End Try
                     MessageBox.Show("数据保存成功!", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 End If
             Else
@@ -78,8 +81,9 @@ Public Class SMS_SetUp
     Private Sub SMS_SetUp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim MyConnection_select As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
         Dim myCommand_select As System.Data.OleDb.OleDbCommand
-        Dim myDataReader_select As System.Data.OleDb.OleDbDataReader
+        Dim myDataReader_select As System.Data.OleDb.OleDbDataReader = Nothing
         Dim sqlStr As String = ""
+        Try
         MyConnection_select.Open()
         sqlStr = "select SMS_UserID,SMS_Psd,SMS_SubNumber,SMS_BizType,SMS_Update_userID,SMS_uu from members_system where id=1"
         myCommand_select = New System.Data.OleDb.OleDbCommand(sqlStr, MyConnection_select)
@@ -114,7 +118,12 @@ Public Class SMS_SetUp
                 TextBox5.Text = myDataReader_select(5)
             End If
         End If
-        MyConnection_select.Close()
+        Catch ex As Exception
+            MessageBox.Show("短信操作出错，请联系管理员！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        Finally
+            If myDataReader_select IsNot Nothing Then myDataReader_select.Close()
+            MyConnection_select.Close()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -127,9 +136,10 @@ Public Class SMS_SetUp
                 Dim timer1 As Timers.Timer
                 timer1 = New Timers.Timer()
                 AddHandler timer1.Elapsed, AddressOf Me.OnTimedEvent
-                ' Elapsed runs on a thread-pool thread because SynchronizingObject is not set.
-                ' OnTimedEvent changes Button3 from that thread, and this setting lets those calls
-                ' through without an exception.
+                ' Elapsed runs on the form's thread because SynchronizingObject is set, and the
+                ' timer fires only once.
+                timer1.SynchronizingObject = Me
+                timer1.AutoReset = False
                 Control.CheckForIllegalCrossThreadCalls = False
                 ' The interval is in milliseconds: 15000 is the 15-second minimum gap stated in
                 ' RichTextBox1.
@@ -166,6 +176,7 @@ Public Class SMS_SetUp
     Public Sub OnTimedEvent(ByVal source As Object, ByVal e As ElapsedEventArgs)
         Me.Button3.Enabled = True ''恢复控件的Enabeld
         Me.Button3.FlatStyle = System.Windows.Forms.FlatStyle.Standard
+        CType(source, Timers.Timer).Dispose()
     End Sub
 
 End Class
