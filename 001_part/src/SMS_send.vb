@@ -156,10 +156,10 @@ Public Class SMS_send
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
+        Dim cn As New OleDb.OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
         Try
             If System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable() Then
 
-                Dim cn As New OleDb.OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
                 Dim cmd As OleDb.OleDbCommand
                 Dim ss_cmd As String = ""
                 Dim dr As OleDb.OleDbDataReader
@@ -221,6 +221,10 @@ Public Class SMS_send
                     If id_uu1 > id_uu Then
 
                         MessageBox.Show("预付款不足，请充值!", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        Me.Button1.Enabled = True
+                        Me.Button1.FlatStyle = FlatStyle.Standard
+                        Me.DataGridView1.AllowUserToAddRows = False
+                        Me.DataGridView2.AllowUserToAddRows = False
                         Exit Sub
                     End If
 
@@ -381,7 +385,13 @@ Public Class SMS_send
                 MessageBox.Show("你的电脑没有连接网络！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
-            MessageBox.Show("短信发送出错，请联系管理员！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Button1.Enabled = True
+            Me.Button1.FlatStyle = FlatStyle.Standard
+            Me.DataGridView1.AllowUserToAddRows = False
+            Me.DataGridView2.AllowUserToAddRows = False
+            MessageBox.Show("短信发送出错，请联系管理员！" & vbCrLf & ex.Message, "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            cn.Close()
         End Try
 
     End Sub
@@ -513,9 +523,10 @@ Public Class SMS_send
 
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
 
-        Dim sb As New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
-        e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), _
-              Me.DataGridView1.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        Using sb As New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), _
+                  Me.DataGridView1.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        End Using
 
     End Sub
 
