@@ -29,6 +29,7 @@ Public Class ViewPhoto
         Dim number As Integer = 0
         Dim adcon As New OleDb.OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString) '新建个人相册的查询
         adcon.Open()
+        Try
         Srcsql = "select id_a8 from members_admin where id=" & Login_UserId & ""
         Dim adcom As New OleDb.OleDbCommand(Srcsql, adcon)
         Dim adread As OleDb.OleDbDataReader = adcom.ExecuteReader()
@@ -36,16 +37,19 @@ Public Class ViewPhoto
         If adread.Read Then
             number = adread(0)
         End If
-        adcon.Close()
+        Finally
+            adcon.Close()
+        End Try
         If number = 0 Then
             MessageBox.Show("个人相册权限不够！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
+            Exit Sub
         End If
         Call Pic_Show(PId)
 
-        ' Drag offsets start from where Pic_Show placed the box.
-        m_Leftx = Me.PictureBox1.Location.X
-        m_Lefty = Me.PictureBox1.Location.Y
+        ' Drag offsets start at the box's own origin.
+        m_Leftx = 0
+        m_Lefty = 0
     End Sub
 
     Sub Pic_Show(ByVal pid As Integer) '照片显示控件
@@ -57,6 +61,7 @@ Public Class ViewPhoto
         Me.Width = wid
         Me.Height = hid
         adcon.Open()
+        Try
         src = "select * from members_photo where id=" & pid & ""
         Dim adcom As New OleDb.OleDbCommand(src, adcon)
         Dim adread As OleDb.OleDbDataReader = adcom.ExecuteReader()
@@ -79,7 +84,9 @@ Public Class ViewPhoto
 
 
             PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = tupian
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' The box takes the photo's pixel size, so Zoom shows it at full size.
             PictureBox1.Width = tupian.Width
             PictureBox1.Height = tupian.Height
@@ -88,7 +95,9 @@ Public Class ViewPhoto
             PictureBox1.Left = (Me.Width - PictureBox1.Width - VScrollBar1.Width) / 2
             PictureBox1.Top = ToolStrip1.Height
         End If
-        adcon.Close()
+        Finally
+            adcon.Close()
+        End Try
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click '上一张
@@ -171,7 +180,7 @@ Public Class ViewPhoto
         Dim picresult As Bitmap = New Bitmap(PictureBox1.Image)
         Dim pointimagexy As Graphics = PictureBox1.CreateGraphics()
         pointimagexy.Clear(Me.PictureBox1.BackColor) '必须要重绘背景，否则会划线
-        pointimagexy.DrawImageUnscaled(picresult, m_Leftx - 152, m_Lefty) '此变量是前一点的坐标
+        pointimagexy.DrawImageUnscaled(picresult, m_Leftx, m_Lefty) '此变量是前一点的坐标
         picresult.Dispose()
         pointimagexy.Dispose()
     End Sub
@@ -185,7 +194,8 @@ Public Class ViewPhoto
             If dig.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Try
                     Me.PrintDocument1.Print()
-                Catch
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Me.PrintDocument1.PrintController.OnEndPrint(Me.PrintDocument1, New System.Drawing.Printing.PrintEventArgs)
                 End Try
             End If
