@@ -17,9 +17,11 @@ Public Class data_Compressed
         RegCopy = ConfigurationManager.AppSettings("RegCopy")
         If RegCopy = 1 Then
             Dim fi As FileInfo = New FileInfo(Dbpath & "\mydb.mdb")
-            ' ts / 1024 is floating division, so 1536 bytes shows as "1.5KB".
-            Dim ts As Integer = fi.Length
-            TextBox1.Text = "当前数据库文件大小：" & (ts / 1024) & "KB"
+            If fi.Exists Then
+                ' ts / 1024 is floating division, so 1536 bytes shows as "1.5KB".
+                Dim ts As Integer = fi.Length
+                TextBox1.Text = "当前数据库文件大小：" & (ts / 1024) & "KB"
+            End If
         Else
             Dim fi As FileInfo = New FileInfo(Application.StartupPath & "\database\mydb.mdb")
             Dim ts As Integer = fi.Length
@@ -84,8 +86,8 @@ Public Class data_Compressed
             '生成文件路径
             newMdbPath = mdbPath.Substring(0, mdbPath.LastIndexOf("\") + 1) & newMdbPath
             '生成连接字符串
-            backupMdbPath = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & newMdbPath & ";"
             sourceCn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + mdbPath & ";Persist Security Info=False;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
+            backupMdbPath = sourceCn.Replace("Data Source=" & mdbPath & ";", "Data Source=" & newMdbPath & ";")
             '实例化JRO对象
             jrc = New JRO.JetEngineClass()
             '执行压缩并生成新文件
@@ -105,10 +107,11 @@ Public Class data_Compressed
 
     Public Shared Sub CompactAccessDB(ByVal connectionString As String, ByVal mdwfilename As String)
         Dim jro As Object = Activator.CreateInstance(Type.GetTypeFromProgID("JRO.JetEngine"))
-        jro.[GetType]().InvokeMember("CompactDatabase", Reflection.BindingFlags.InvokeMethod, Nothing, jro, New Object() {connectionString, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\tempdb.mdb;Jet OLEDB:Engine Type=5"})
+        Dim tmpPath As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".mdb")
+        jro.[GetType]().InvokeMember("CompactDatabase", Reflection.BindingFlags.InvokeMethod, Nothing, jro, New Object() {connectionString, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & tmpPath & ";Jet OLEDB:Engine Type=5"})
         ' File.Move throws when the target exists, so the old file is deleted first.
         File.Delete(mdwfilename)
-        File.Move("C:\tempdb.mdb", mdwfilename)
+        File.Move(tmpPath, mdwfilename)
         Marshal.ReleaseComObject(jro)
         jro = Nothing
     End Sub
