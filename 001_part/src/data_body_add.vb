@@ -60,7 +60,7 @@ Public Class data_body_add
         cmd.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         cmd.Parameters("@id").Value = toptable2
         cmd.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        cmd.Parameters("@id_name").Value = Me.TextBox1.Text
+        cmd.Parameters("@id_name").Value = sr
         cmd.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
         cmd.Parameters("@id_order").Value = toptable
         cmd.ExecuteNonQuery()
