@@ -62,7 +62,7 @@ Public Class data_body_edit
         ' OLE DB binds parameters by position, not by name, so they must be added in the order the
         ' placeholders appear: @id_name, then @id.
         mySelect.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        mySelect.Parameters("@id_name").Value = TextBox1.Text
+        mySelect.Parameters("@id_name").Value = strValue
         mySelect.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         mySelect.Parameters("@id").Value = MemberId
         mySelect.ExecuteNonQuery()
