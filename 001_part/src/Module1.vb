@@ -107,4 +107,21 @@ Module Module1
         End If
         Return bSuccess
     End Function
+
+    ''' <summary>
+    ''' The id_order next to order in table: the largest one below it when up is True, else the smallest
+    ''' one above it. Gaps left by deletes are skipped. With no such row it returns order - 1 or order + 1.
+    ''' </summary>
+    Public Function NeighbourOrder(ByVal table As String, ByVal order As Integer, ByVal up As Boolean) As Integer
+        Dim conn As New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+        Dim cmd As New OleDbCommand(If(up, "select max(id_order) from " & table & " where id_order<?", "select min(id_order) from " & table & " where id_order>?"), conn)
+        cmd.Parameters.AddWithValue("@order", order)
+        Try
+            conn.Open()
+            Dim found As Object = cmd.ExecuteScalar()
+            Return If(IsDBNull(found), If(up, order - 1, order + 1), CInt(found))
+        Finally
+            conn.Close()
+        End Try
+    End Function
 End Module

@@ -146,9 +146,9 @@ Public Class data_car
             Dim myDataReader As OleDb.OleDbDataReader
             v_id = Me.DataGridView1.CurrentRow.Cells("id").Value()
             v_id_order = Me.DataGridView1.CurrentRow.Cells("id_order").Value()
-            ' The neighbour above is found by subtracting 1, so id_order values must run without
-            ' gaps.
-            prev_id_order = v_id_order - 1
+            ' The neighbour above is the largest id_order below this one, so id_order values may
+            ' have gaps.
+            prev_id_order = NeighbourOrder("whz_car", v_id_order, True)
             ' Stays 1 when the table has no rows, because min() then returns NULL.
             i_min = 1
             DA.Open() '连接数据库
@@ -177,7 +177,7 @@ Public Class data_car
             strSql = "Update whz_car set id_order=10000 where id_order=" & v_id_order & ""
             Command = New OleDb.OleDbCommand(strSql, DA)
             Command.ExecuteNonQuery()
-            strSql = "Update whz_car set id_order=id_order+1 where id_order=" & prev_id_order & ""
+            strSql = "Update whz_car set id_order=" & v_id_order & " where id_order=" & prev_id_order & ""
             Command = New OleDb.OleDbCommand(strSql, DA)
             Command.ExecuteNonQuery()
             strSql = "Update whz_car set id_order=" & prev_id_order & " where id_order=10000"
@@ -202,8 +202,9 @@ Public Class data_car
             Dim myDataReader As OleDb.OleDbDataReader
             v_id = Me.DataGridView1.CurrentRow.Cells("id").Value()
             v_id_order = Me.DataGridView1.CurrentRow.Cells("id_order").Value()
-            ' The neighbour below is found by adding 1, so id_order values must run without gaps.
-            next_id_order = v_id_order + 1
+            ' The neighbour below is the smallest id_order above this one, so id_order values may
+            ' have gaps.
+            next_id_order = NeighbourOrder("whz_car", v_id_order, False)
             ' Stays 1 when the table has no rows, because max() then returns NULL.
             i_max = 1
             DA.Open() '连接数据库
