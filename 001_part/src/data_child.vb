@@ -49,8 +49,9 @@ Public Class data_child
   ''' rows, not id or id_order.
   ''' </summary>
   Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-    Dim brush_red As SolidBrush = New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
-    e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture), Me.DataGridView1.DefaultCellStyle.Font, brush_red, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+    Using brush_red As SolidBrush = New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+      e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture), Me.DataGridView1.DefaultCellStyle.Font, brush_red, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+    End Using
   End Sub
 
   Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
