@@ -66,7 +66,7 @@ Public Class data_child_add
       objCmd.Parameters("@id").Value = id_int
 
       objCmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id_name", OleDbType.VarChar))
-      objCmd.Parameters("@id_name").Value = TextBox1.Text
+      objCmd.Parameters("@id_name").Value = temp_text
 
       objCmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id_order", OleDbType.Integer))
       objCmd.Parameters("@id_order").Value = temp_order
