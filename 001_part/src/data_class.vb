@@ -25,7 +25,7 @@ Public Class data_class
         Do While reader.Read()
             ' Each type becomes an empty list element whose id and info attributes come from id
             ' and id_name.
-            ClassListStr = ClassListStr & "<list id='" & reader(0) & "' info='" & reader(1) & "'>" & Chr(13) & Chr(10)
+            ClassListStr = ClassListStr & "<list id='" & reader(0) & "' info='" & System.Security.SecurityElement.Escape(reader(1).ToString()) & "'>" & Chr(13) & Chr(10)
             ClassListStr = ClassListStr & "</list>" & Chr(13) & Chr(10)
         Loop
         oleCn.Close()
@@ -82,11 +82,12 @@ Public Class data_class
     End Sub
 
     Private Sub DataGridView1_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-        Dim infoBrush As SolidBrush = New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+        Using infoBrush As SolidBrush = New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
         ' The row header shows a 1-based position, so the first row is labelled 1 whatever its id
         ' or id_order.
         Dim info As String = (e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture)
         e.Graphics.DrawString(info, DataGridView1.DefaultCellStyle.Font, infoBrush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        End Using
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
