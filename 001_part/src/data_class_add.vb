@@ -36,6 +36,7 @@ Public Class data_class_add
         strCmd = ""
         Maxorder = 0
         MaxId = 0
+        Try
         cnAccess.Open()
         ' An empty table gives NULL and order 0; otherwise max plus one, e.g. highest order 4
         ' gives 5.
@@ -72,11 +73,14 @@ Public Class data_class_add
         cmdAddUser.Parameters.Add(New OleDb.OleDbParameter("@id", OleDb.OleDbType.Integer))
         cmdAddUser.Parameters("@id").Value = MaxId
         cmdAddUser.Parameters.Add(New OleDb.OleDbParameter("@id_name", OleDb.OleDbType.VarChar))
-        cmdAddUser.Parameters("@id_name").Value = TextBox1.Text
+        cmdAddUser.Parameters("@id_name").Value = UserName
         cmdAddUser.Parameters.Add(New OleDb.OleDbParameter("@id_order", OleDb.OleDbType.Integer))
         cmdAddUser.Parameters("@id_order").Value = Maxorder
         cmdAddUser.ExecuteNonQuery()
         cnAccess.Close()
+        Finally
+            cnAccess.Dispose()
+        End Try
 
         Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.OK
