@@ -17,6 +17,7 @@ Public Class data_class_edit
         Dim MyReader As OleDb.OleDbDataReader
 
         cnAccess.Open()
+        Try
         strCmd = "select id_name from members_dj where id=" & MemberId & ""
         cmdAddUser = New OleDb.OleDbCommand(strCmd, cnAccess)
         MyReader = cmdAddUser.ExecuteReader
@@ -29,7 +30,9 @@ Public Class data_class_edit
                 Me.TextBox1.Text = CStr(MyReader.Item(0))
             End If
         End If
-        cnAccess.Close()
+        Finally
+            cnAccess.Close()
+        End Try
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Me.Close()
@@ -58,17 +61,20 @@ Public Class data_class_edit
 
         strCmd = ""
         cnAccess.Open()
+        Try
         strCmd = "update members_dj set id_name=@id_name where id=@id"
         cmdAddUser = New OleDb.OleDbCommand(strCmd, cnAccess)
         ' OLE DB binds by position, so @id_name must be added before @id as in the SQL.
         cmdAddUser.Parameters.Add(New OleDb.OleDbParameter("@id_name", OleDb.OleDbType.VarChar))
-        cmdAddUser.Parameters("@id_name").Value = Me.TextBox1.Text
+        cmdAddUser.Parameters("@id_name").Value = ClassName
 
         cmdAddUser.Parameters.Add(New OleDb.OleDbParameter("@id", OleDb.OleDbType.Integer))
         cmdAddUser.Parameters("@id").Value = MemberId
         ' If no row has this id, nothing is updated and no message is shown.
         cmdAddUser.ExecuteNonQuery()
-        cnAccess.Close()
+        Finally
+            cnAccess.Close()
+        End Try
 
         Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.OK
