@@ -51,10 +51,11 @@ Public Class data_edu
     '重新定义行号的显示
     Private Sub DataGridView1_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
         ' Paints a 1-based row number in each row header, so the third row shows 3.
-        Dim b As New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+        Using b As New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), _
             Me.DataGridView1.DefaultCellStyle.Font, _
                               b, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        End Using
 
     End Sub
 
