@@ -39,6 +39,7 @@ Public Class data_edu_add
         Dim chenge_order As Integer = 0
         Dim chenge_id As Integer = 0
 
+        Try
         sqlconn.Open()
         ' The new level goes to the bottom: its order is max + 1, or 0 when the table is empty.
         ' With orders 0 to 4 it gets 5.
@@ -87,7 +88,7 @@ Public Class data_edu_add
         sqlcom.Parameters("@id").Value = chenge_id
 
         sqlcom.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        sqlcom.Parameters("@id_name").Value = TextBox1.Text
+        sqlcom.Parameters("@id_name").Value = _check
 
         sqlcom.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
         sqlcom.Parameters("@id_order").Value = chenge_order
@@ -95,6 +96,9 @@ Public Class data_edu_add
         ' 执行SQL 命令
         sqlcom.ExecuteNonQuery()
         sqlconn.Close()
+        Finally
+            sqlconn.Close()
+        End Try
         Me.Close()
         ' The list form reloads its grid only when this result is OK.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
