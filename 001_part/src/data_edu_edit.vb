@@ -29,16 +29,19 @@ Public Class data_edu_edit
             Dim conn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             Dim Strsql As String = ""
             conn.Open()
+            Try
             Strsql = "update whz_edu set id_name=@id_name where id=@id"
             Dim objcmd As OleDbCommand = New OleDbCommand(Strsql, conn)
             ' OleDb binds parameters by position, not by name, so they must be added in the same
             ' order as the placeholders in the SQL.
             objcmd.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-            objcmd.Parameters("@id_name").Value = TextBox1.Text
+            objcmd.Parameters("@id_name").Value = txt_id_name
             objcmd.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
             objcmd.Parameters("@id").Value = MemberId
             objcmd.ExecuteNonQuery()
-            conn.Close()
+            Finally
+                conn.Close()
+            End Try
             Me.Close()
             ' ShowDialog hands this value back to the caller.
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -51,6 +54,7 @@ Public Class data_edu_edit
         Dim Rs As OleDbDataReader
         Dim Strsql As String = ""
         conn.Open()
+        Try
         ' MemberId is an Integer, so only a number is concatenated into the query.
         Strsql = "select id_name from whz_edu where id=" & MemberId & ""
         Cmd = New OleDbCommand(Strsql, conn)
@@ -62,7 +66,9 @@ Public Class data_edu_edit
                 TextBox1.Text = Rs(0)
             End If
         End If
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
