@@ -56,8 +56,9 @@ Public Class data_face
     ''' id or id_order.
     ''' </summary>
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-        Dim centerFormat As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
-        e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, centerFormat, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        Using centerFormat As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, centerFormat, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        End Using
     End Sub
 
     ''' <summary>
@@ -127,8 +128,8 @@ Public Class data_face
     End Sub
 
     ''' <summary>
-    ''' Swaps the selected row with the one above it. This relies on the row above holding exactly
-    ''' DGV_Order - 1.
+    ''' Swaps the selected row with the one above it, which holds the largest id_order below
+    ''' DGV_Order.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If DataGridView1.RowCount > 0 Then
@@ -140,7 +141,7 @@ Public Class data_face
             DGV_ID = DataGridView1.CurrentRow.Cells("id").Value
             DGV_Order = DataGridView1.CurrentRow.Cells("id_order").Value
             ' NewId is a target order value, not a record id. For example, order 3 becomes 2.
-            NewId = DGV_Order - 1
+            NewId = NeighbourOrder("whz_face", DGV_Order, True)
             ' Kept as 1 when the table has no non-null id_order.
             MinOrder = 1
             conn.Open()
@@ -164,7 +165,7 @@ Public Class data_face
                 Cmd = New OleDbCommand(Strsql, conn)
                 Cmd.ExecuteNonQuery()
 
-                Strsql = "Update  whz_face set id_order=id_order+1 where id_order=" & NewId & ""
+                Strsql = "Update  whz_face set id_order=" & DGV_Order & " where id_order=" & NewId & ""
                 Cmd = New OleDbCommand(Strsql, conn)
                 Cmd.ExecuteNonQuery()
 
@@ -189,7 +190,7 @@ Public Class data_face
             Dim DGV_ID, DGV_Order, NewId, MaxOrder As Integer
             DGV_ID = DataGridView1.CurrentRow.Cells("id").Value
             DGV_Order = DataGridView1.CurrentRow.Cells("id_order").Value
-            NewId = DGV_Order + 1
+            NewId = NeighbourOrder("whz_face", DGV_Order, False)
             ' Kept as 1 when the table has no non-null id_order.
             MaxOrder = 1
             conn.Open()
