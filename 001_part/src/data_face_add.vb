@@ -33,6 +33,7 @@ Public Class data_face_add
         Dim i0, i As Integer
         i0 = 0
         i = 0
+        Try
         cn.Open()
         ' The new entry gets max+1 and sorts last. An empty table returns NULL and starts at 0.
         ' Example: max 7 gives 8.
@@ -73,11 +74,13 @@ Public Class data_face_add
         MyCom.Parameters.Item("@id").Value = i
         MyCom.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
         ' Stores the untrimmed text.
-        MyCom.Parameters.Item("@id_name").Value = TextBox1.Text
+        MyCom.Parameters.Item("@id_name").Value = MyString1
         MyCom.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
         MyCom.Parameters.Item("@id_order").Value = i0
         MyCom.ExecuteNonQuery()
+        Finally
         cn.Close()
+        End Try
         Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
