@@ -27,6 +27,7 @@ Public Class data_face_edit
         Dim MySQL As String
         MySQL = ""
         cn.Open()
+        Try
         MySQL = "select id_name from whz_face where id=@id"
         com = New OleDbCommand(MySQL, cn)
         com.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
@@ -40,7 +41,9 @@ Public Class data_face_edit
                 TextBox1.Text = MyRead.Item(0)
             End If
         End If
+        Finally
         cn.Close()
+        End Try
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -71,17 +74,20 @@ Public Class data_face_edit
         Dim MyCom As OleDbCommand
         MySQL = ""
         cn.Open()
+        Try
         ' Parameters bind by position, so @id_name must be added before @id to match this
         ' statement.
         MySQL = "update whz_face set id_name=@id_name where id=@id"
         MyCom = New OleDbCommand(MySQL, cn)
         MyCom.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
         ' Stores the untrimmed text; only the checks use MyString1.
-        MyCom.Parameters.Item("@id_name").Value = TextBox1.Text
+        MyCom.Parameters.Item("@id_name").Value = MyString1
         MyCom.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         MyCom.Parameters.Item("@id").Value = MemberId
         MyCom.ExecuteNonQuery()
+        Finally
         cn.Close()
+        End Try
         Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
