@@ -43,6 +43,7 @@ Public Class data_family
         ' Rows are numbered by display position, starting at 1, in the row header. The number is
         ' independent of id and id_order.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        brush.Dispose()
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If DataGridView1.RowCount > 0 Then
@@ -149,31 +150,36 @@ Public Class data_family
             End If
 
             CN.Open()
+            Dim TR As OleDbTransaction = CN.BeginTransaction()
+            Try
 
-            ' The selected row is parked at 10000 first, so that while its neighbour shifts into
-            ' its slot no two rows share an order value that the next statement could match. This
-            ' assumes no real entry has id_order 10000.
-            SQL = "Update  whz_family set id_order=10000 where id_order=@id_order"
-            CMD = New OleDbCommand(SQL, CN)
-            CMD.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
-            CMD.Parameters("@id_order").Value = id_order
-            CMD.ExecuteNonQuery()
+                ' The selected row is parked at 10000 first, so that while its neighbour shifts into
+                ' its slot no two rows share an order value that the next statement could match. This
+                ' assumes no real entry has id_order 10000.
+                SQL = "Update  whz_family set id_order=10000 where id_order=@id_order"
+                CMD = New OleDbCommand(SQL, CN, TR)
+                CMD.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
+                CMD.Parameters("@id_order").Value = id_order
+                CMD.ExecuteNonQuery()
 
-            ' Example: selected row 5 and neighbour 4. Step one sets 5 to 10000, this step moves 4
-            ' to 5, and the last step sets 10000 to 4. This relies on consecutive order values; if
-            ' no row holds id_order-1, this step changes nothing.
-            SQL = "Update  whz_family set id_order=id_order+1 where id_order=@id_order_in"
-            CMD = New OleDbCommand(SQL, CN)
-            CMD.Parameters.Add(New OleDbParameter("@id_order_in", OleDbType.Integer))
-            CMD.Parameters("@id_order_in").Value = id_order_in
-            CMD.ExecuteNonQuery()
+                ' Example: selected row 5 and neighbour 4. Step one sets 5 to 10000, this step moves 4
+                ' to 5, and the last step sets 10000 to 4. This relies on consecutive order values; if
+                ' no row holds id_order-1, this step changes nothing.
+                SQL = "Update  whz_family set id_order=id_order+1 where id_order=@id_order_in"
+                CMD = New OleDbCommand(SQL, CN, TR)
+                CMD.Parameters.Add(New OleDbParameter("@id_order_in", OleDbType.Integer))
+                CMD.Parameters("@id_order_in").Value = id_order_in
+                CMD.ExecuteNonQuery()
 
-            SQL = "Update  whz_family set id_order=@id_order_in where id_order=10000"
-            CMD = New OleDbCommand(SQL, CN)
-            CMD.Parameters.Add(New OleDbParameter("@id_order_in", OleDbType.Integer))
-            CMD.Parameters("@id_order_in").Value = id_order_in
-            CMD.ExecuteNonQuery()
-            CN.Close()
+                SQL = "Update  whz_family set id_order=@id_order_in where id_order=10000"
+                CMD = New OleDbCommand(SQL, CN, TR)
+                CMD.Parameters.Add(New OleDbParameter("@id_order_in", OleDbType.Integer))
+                CMD.Parameters("@id_order_in").Value = id_order_in
+                CMD.ExecuteNonQuery()
+                TR.Commit()
+            Finally
+                CN.Close()
+            End Try
 
 
             ' Reload so the grid shows the new order and its id_order cells match the table.

@@ -23,6 +23,10 @@ Namespace Global.System.Data.OleDb
             _connection = connection
         End Sub
 
+        Public Sub New(cmdText As String, connection As OleDbConnection, transaction As OleDbTransaction)
+            Me.New(cmdText, connection)
+        End Sub
+
         Public Overrides Property CommandText As String
             Get
                 Return _text

@@ -86,7 +86,11 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function BeginDbTransaction(isolationLevel As IsolationLevel) As Common.DbTransaction
-            Throw New NotSupportedException()
+            Return BeginTransaction()
+        End Function
+
+        Public Shadows Function BeginTransaction() As OleDbTransaction
+            Return New OleDbTransaction(Me, Inner.BeginTransaction())
         End Function
 
         Public Shadows Function CreateCommand() As OleDbCommand
