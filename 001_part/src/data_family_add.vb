@@ -68,7 +68,7 @@ Public Class data_family_add
         CMD.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         CMD.Parameters("@id").Value = id
         CMD.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        CMD.Parameters("@id_name").Value = TextBox1.Text
+        CMD.Parameters("@id_name").Value = str_name
         CMD.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
         CMD.Parameters("@id_order").Value = id_order
         CMD.ExecuteNonQuery()
