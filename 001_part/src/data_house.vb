@@ -135,7 +135,7 @@ Public Class data_house
     End Sub
 
     ''' <summary>
-    ''' Swaps the current row with the row whose id_order is one lower.
+    ''' Swaps the current row with the row that has the next lower id_order.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim DNS As OleDbConnection
@@ -149,7 +149,7 @@ Public Class data_house
             rowID = DataGridView1.CurrentRow.Cells("id").Value
             ' This value comes from the grid as of the last load_data call.
             order_size = DataGridView1.CurrentRow.Cells("id_order").Value
-            order_new = order_size - 1
+            order_new = NeighbourOrder("whz_house", order_size, True)
             '不能再向上移动的处理
             minOrder = 1
             DNS.Open()
@@ -175,9 +175,9 @@ Public Class data_house
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 
-            ' If no row holds order_new, as across a gap, this update matches nothing and the
-            ' moved row just takes order_new.
-            str_sql = "Update  whz_house set id_order=id_order+1 where id_order=" & order_new & ""
+            ' order_new is the nearest lower id_order, so across a gap the neighbour still
+            ' takes order_size.
+            str_sql = "Update  whz_house set id_order=" & order_size & " where id_order=" & order_new & ""
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 
@@ -204,7 +204,7 @@ Public Class data_house
             DNS = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             rowID = DataGridView1.CurrentRow.Cells("id").Value
             order_size = DataGridView1.CurrentRow.Cells("id_order").Value
-            order_new = order_size + 1
+            order_new = NeighbourOrder("whz_house", order_size, False)
 
             '不能再向下移动的处理
             max_order_size = 1
@@ -232,7 +232,7 @@ Public Class data_house
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 
-            str_sql = "Update whz_house set id_order=id_order-1 where id_order=" & order_new & ""
+            str_sql = "Update whz_house set id_order=" & order_size & " where id_order=" & order_new & ""
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 
