@@ -35,6 +35,7 @@ Public Class data_mingzu_add
         order_max = 0
         order_now = 0
 
+        Try
         myConnection.Open()
         mySql = "select max(id_order) from mingzu"
         myCmd = New OleDbCommand(mySql, myConnection)
@@ -73,11 +74,14 @@ Public Class data_mingzu_add
         myCmd.Parameters.Add(New OleDbParameter("@id_num", OleDbType.Integer))
         myCmd.Parameters("@id_num").Value = order_now
         myCmd.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        myCmd.Parameters("@id_name").Value = TextBox1.Text
+        myCmd.Parameters("@id_name").Value = shicun
         myCmd.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
         myCmd.Parameters("@id_order").Value = order_max
         myCmd.ExecuteNonQuery()
         myConnection.Close()
+        Finally
+            myConnection.Close()
+        End Try
 
         Me.Close()
         ' The list form reloads only on OK. Setting it after Close still counts, since a modal
