@@ -71,7 +71,7 @@ Public Class data_mingzu_edit
         strSQL = "update mingzu set id_name=@id_name where id_num=@id_num"
         academy_cmd = New OleDbCommand(strSQL, academy_data)
         academy_cmd.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        academy_cmd.Parameters("@id_name").Value = TextBox1.Text
+        academy_cmd.Parameters("@id_name").Value = txtMingzu
         academy_cmd.Parameters.Add(New OleDbParameter("@id_num", OleDbType.Integer))
         ' Parameters are added in the same order as the placeholders appear in the SQL, because
         ' OleDb binds them by position rather than by name.
