@@ -53,6 +53,7 @@ Public Class data_money
         ' Paints a 1-based row number in the row header. For the third row, e.RowIndex 2 draws
         ' "3". The offsets 20 and 4 place the number inside the header cell.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, indexBrush, (e.RowBounds.Location.X + 20), (e.RowBounds.Location.Y + 4))
+        indexBrush.Dispose()
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
