@@ -66,6 +66,7 @@ Public Class data_work
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), _
 DataGridView1.DefaultCellStyle.Font, brush, CType(e.RowBounds.Location.X + 20, Single), _
 CType(e.RowBounds.Location.Y + 4, Single))
+        brush.Dispose()
 
 
     End Sub
@@ -138,8 +139,8 @@ CType(e.RowBounds.Location.Y + 4, Single))
     End Sub
 
     ''' <summary>
-    ''' Moves the current row up one place by swapping its id_order with the row whose id_order is
-    ''' one less.
+    ''' Moves the current row up one place by swapping its id_order with the row that has the next
+    ''' smaller id_order.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         '上移
@@ -156,7 +157,7 @@ CType(e.RowBounds.Location.Y + 4, Single))
 
             id_order_loc = DataGridView1.CurrentRow.Cells("id").Value
             id_order2 = DataGridView1.CurrentRow.Cells("id_order").Value
-            id_order_loc_end = id_order2 - 1
+            id_order_loc_end = NeighbourOrder("whz_work", id_order2, True)
             ' Stays 1 when MIN returns NULL on an empty table.
             min_id_order = 1
             oleconn.Open()
@@ -184,9 +185,9 @@ CType(e.RowBounds.Location.Y + 4, Single))
             strsql = "Update whz_work set id_order=10000 where id_order=" & id_order2 & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
-            ' This expects contiguous id_order values. If no row holds one less, this updates
-            ' nothing and the moved row still takes that value.
-            strsql = "Update whz_work set id_order=id_order+1 where id_order=" & id_order_loc_end & ""
+            ' The neighbour is the row with the next smaller id_order, so gaps in the numbering
+            ' are skipped, and it takes the moved row's old value.
+            strsql = "Update whz_work set id_order=" & id_order2 & " where id_order=" & id_order_loc_end & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
             strsql = "Update whz_work set id_order=" & id_order_loc_end & " where id_order=10000"
@@ -199,7 +200,7 @@ CType(e.RowBounds.Location.Y + 4, Single))
     End Sub
 
     ''' <summary>
-    ''' Mirror of the up move. It swaps id_order with the row whose id_order is one more.
+    ''' Mirror of the up move. It swaps id_order with the row that has the next larger id_order.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         '下移
@@ -214,7 +215,7 @@ CType(e.RowBounds.Location.Y + 4, Single))
             Dim DataReader As OleDbDataReader
             id_order_loc = DataGridView1.CurrentRow.Cells("id").Value
             id_order2 = DataGridView1.CurrentRow.Cells("id_order").Value
-            id_order_loc_end = id_order2 + 1
+            id_order_loc_end = NeighbourOrder("whz_work", id_order2, False)
             ' Stays 1 when MAX returns NULL on an empty table.
             max_id_order = 1
             oleconn.Open()
@@ -239,7 +240,7 @@ CType(e.RowBounds.Location.Y + 4, Single))
             strsql = "Update whz_work set id_order=10000 where id_order=" & id_order2 & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
-            strsql = "Update whz_work  set id_order=id_order-1 where id_order=" & id_order_loc_end & ""
+            strsql = "Update whz_work  set id_order=" & id_order2 & " where id_order=" & id_order_loc_end & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
             strsql = "Update whz_work   set id_order=" & id_order_loc_end & " where id_order=10000"
