@@ -28,6 +28,7 @@ Public Class data_work_add
             Exit Sub
         End If
         oleconn = New OleDb.OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+        Try
         oleconn.Open()
         strSQL = "select max(id_order) from whz_work"
         oleDbCmd = New OleDb.OleDbCommand(strSQL, oleconn)
@@ -64,11 +65,14 @@ Public Class data_work_add
         oleDbCmd.Parameters.Add(New OleDb.OleDbParameter("@id", OleDb.OleDbType.Integer))
         oleDbCmd.Parameters("@id").Value = id_max
         oleDbCmd.Parameters.Add(New OleDb.OleDbParameter("@id_name", OleDb.OleDbType.VarChar))
-        oleDbCmd.Parameters("@id_name").Value = TextBox1.Text
+        oleDbCmd.Parameters("@id_name").Value = id_name_new
         oleDbCmd.Parameters.Add(New OleDb.OleDbParameter("@id_order", OleDb.OleDbType.Integer))
         oleDbCmd.Parameters("@id_order").Value = id_order_max
         oleDbCmd.ExecuteNonQuery()
         oleconn.Close()
+        Finally
+            oleconn.Close()
+        End Try
         Me.Close()
         ' data_work checks for OK to decide whether to reload the list.
         Me.DialogResult = Windows.Forms.DialogResult.OK
