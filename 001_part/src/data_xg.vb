@@ -107,6 +107,16 @@ Public Class data_xg
 
                     command.ExecuteNonQuery()
 
+                    '计算操作语句
+                    connection_string_sql = "Update whz_xg set id_order=id_order-1 where id_order>@id_order"
+
+                    command = New OleDbCommand(connection_string_sql, connection)
+
+                    command.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
+                    command.Parameters("@id_order").Value = DataGridView1.CurrentRow.Cells("id_order").Value
+
+                    command.ExecuteNonQuery()
+
                     connection.Close()
 
                     Me.load_data()
