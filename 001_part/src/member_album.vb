@@ -56,6 +56,7 @@ Public Class member_album
         If add_flag = 0 Then
             MessageBox.Show("个人相册权限不够！", "示例程序", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
+            Exit Sub
         End If
         Load_pics()
 
@@ -227,14 +228,15 @@ Public Class member_album
                     End If
                     objConnection.Close()
                     objConnection.Open()
-                    ' The default photo's bytes are copied into the member record, and id_photo_zt
-                    ' is set to 3.
-                    sql = "update members_user set id_photo=@id_photo,id_photo_zt=3  where id_num=@id_num"
+                    ' The default photo's bytes and grade are copied into the member record, and
+                    ' id_photo_zt is set to 3.
+                    sql = "update members_user set id_photo=@id_photo,id_photo_zt=3,id_photo_dj=@id_photo_dj  where id_num=@id_num"
                     cmd = New OleDbCommand(sql, objConnection)
                     ' The parameter is typed VarBinary explicitly so the byte array is sent as
                     ' binary.
                     cmd.Parameters.Add(New OleDbParameter("@id_photo", OleDbType.VarBinary))
                     cmd.Parameters("@id_photo").Value = photo_pic
+                    cmd.Parameters.AddWithValue("@id_photo_dj", photo_dj)
                     cmd.Parameters.AddWithValue("@id_num", MemberId)
                     cmd.ExecuteNonQuery()
                     objConnection.Close()
@@ -269,6 +271,7 @@ Public Class member_album
         '设定显示的样式，有列表，详细信息等样式，可以通过菜单的帮助查看具体的定义的参数内容
         Me.ListView1.View = System.Windows.Forms.View.LargeIcon
         objConnection.Open()
+        Try
         sql = "select * from members_photo where id_num=@id_num order by id asc"
         cmd = New OleDbCommand(sql, objConnection)
         cmd.Parameters.AddWithValue("@id_num", MemberId)
@@ -290,6 +293,7 @@ Public Class member_album
                 ' 260). The ImageList scales it down afterwards.
                 g.DrawImage(wmImg, New Rectangle(img_temp.Width - wmImg.Width, img_temp.Height - wmImg.Height, wmImg.Width, wmImg.Height), 0, 0, wmImg.Width, wmImg.Height, GraphicsUnit.Pixel)
                 g.Dispose()
+                wmImg.Dispose()
                 Dim thumbImg_ As Bitmap = New Bitmap(img_temp)
                 img_temp.Dispose()
                 Me.ImageList1.Images.Add(thumbImg_)
@@ -309,7 +313,9 @@ Public Class member_album
             Me.ListView1.Items.Add(objListItem)
             sci = sci + 1
         End While
-        objConnection.Close()
+        Finally
+            objConnection.Close()
+        End Try
         ' PhotoIndex is left equal to the number of thumbnails, so the upload handler can append
         ' the next image at the matching index.
         PhotoIndex = sci
