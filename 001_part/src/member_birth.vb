@@ -107,6 +107,7 @@ Public Class member_birth
             Dim info As New MemberInfo(memberNum) '实例化窗体
             SetMid(info)
             info.ShowDialog()  '模式对话框
+            info.Dispose()
 
         End If
 
@@ -169,6 +170,7 @@ Public Class member_birth
         ' Row numbers start at 1 and are drawn 20 pixels right and 4 down from the row's top-left
         ' corner, inside the row header.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4) '为行头添加数字，实现数字自动增加
+        brush.Dispose()
     End Sub
 
     ''时钟
@@ -244,6 +246,7 @@ Public Class member_birth
     Private Sub DataGridView2_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView2.RowPostPaint
         Dim brush As New System.Drawing.SolidBrush(DataGridView2.RowHeadersDefaultCellStyle.ForeColor) ' 行号的画笔颜色为行头的前景色
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView2.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4) '为行头添加数字，实现数字自动增加
+        brush.Dispose()
 
     End Sub
 
@@ -309,6 +312,7 @@ Public Class member_birth
     Private Sub DataGridView3_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView3.RowPostPaint
         Dim brush As New System.Drawing.SolidBrush(DataGridView3.RowHeadersDefaultCellStyle.ForeColor) ' 行号的画笔颜色为行头的前景色
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView3.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4) '为行头添加数字，实现数字自动增加
+        brush.Dispose()
 
     End Sub
 
@@ -443,6 +447,7 @@ Public Class member_birth
 
         Dim brush As New System.Drawing.SolidBrush(DataGridView4.RowHeadersDefaultCellStyle.ForeColor) '行号的画笔颜色为行头的前景色
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView4.DefaultCellStyle.Font, brush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4) '并为行头添加数字，实现数字自动增加
+        brush.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -677,6 +682,7 @@ Public Class member_birth
                 MyPrintPreviewDialog.Document = PrintDocument1
                 PreviewPrintButton(MyPrintPreviewDialog)
                 MyPrintPreviewDialog.ShowDialog()
+                MyPrintPreviewDialog.Dispose()
             End If
         Else '如果没有打印权限
             MessageBox.Show("您没有打印功能权限!", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
