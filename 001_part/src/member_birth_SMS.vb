@@ -111,9 +111,10 @@ Public Class member_birth_SMS
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim conn As OleDbConnection = Nothing
         Try
             If NetworkInterface.GetIsNetworkAvailable() Then
-                Dim conn As New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString) '连接数据库
+                conn = New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString) '连接数据库
                 Dim cmd As OleDbCommand '执行SQl语句
                 Dim reader As OleDbDataReader '读取SQL查询返回的结果
                 Dim strSql As String = "" '待执行的sql命令
@@ -171,6 +172,10 @@ Public Class member_birth_SMS
                     y = basicTool.getPageCount(RichTextBox1.Text) * y
                     If x < y Then
                         MessageBox.Show("预付款不足，请充值!", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        Button1.Enabled = True
+                        Button1.FlatStyle = FlatStyle.Standard
+                        DataGridView1.AllowUserToAddRows = False
+                        DataGridView2.AllowUserToAddRows = False
                         Exit Sub
                     End If
                     conn.Open() '打开数据库引擎
@@ -196,6 +201,7 @@ Public Class member_birth_SMS
                         For j = 0 To DataGridView1.Columns.Count - 1
                             newrow.Cells(j).Value = DataGridView1.Rows(i).Cells(j).Value
                         Next
+                        If IsDBNull(DataGridView1.Rows(i).Cells("id_sj").Value) Then Continue For
                         id_TelNumer = DataGridView1.Rows(i).Cells("id_sj").Value
                         Dim id_id_num As Integer = DataGridView1.Rows(i).Cells("id_num").Value
                         Dim id_truename As String = DataGridView1.Rows(i).Cells("id_truename").Value
@@ -308,6 +314,14 @@ Public Class member_birth_SMS
                 MessageBox.Show("你的电脑没有连接网络！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
+            If conn IsNot Nothing Then
+                conn.Close()
+                conn.Dispose()
+            End If
+            Button1.Enabled = True
+            Button1.FlatStyle = FlatStyle.Standard
+            DataGridView1.AllowUserToAddRows = False
+            DataGridView2.AllowUserToAddRows = False
             MessageBox.Show("短信操作出错，请联系管理员！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
