@@ -130,7 +130,7 @@ Public Class member_order
         conn.Close()
         Label1.Text = "总共有" & DataGridView1.RowCount & "条记录"
         conn.Open()
-        strSQL = "select sum(id_money) from members_order"
+        strSQL = "select sum(id_money) from members_order where id_num=" & MemberId & ""
         cmd = New OleDb.OleDbCommand(strSQL, conn)
         reader = cmd.ExecuteReader
         If reader.Read Then
@@ -363,6 +363,7 @@ Public Class member_order
         ' Row numbers are 1-based and drawn in the row header after each row paints, offset 20 px
         ' right and 4 px down from the row's corner.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        b.Dispose()
     End Sub
 #End Region
 #Region "订单修改"
@@ -408,11 +409,13 @@ Public Class member_order
                         ' Cells(0) is id_no only because it is first in the select list in
                         ' LoadData. Reordering that list changes which value is deleted here.
                         id_no = CDbl(DataGridView1.SelectedRows(i).Cells(0).Value)
-                        conn.Open()
-                        Tmpstr = "delete from members_order where id_no=" & id_no & ""
-                        cmd = New OleDb.OleDbCommand(Tmpstr, conn)
-                        cmd.ExecuteNonQuery()
-                        conn.Close()
+                        If CInt(DataGridView1.SelectedRows(i).Cells("id_zt").Value) = 1 Then
+                            conn.Open()
+                            Tmpstr = "delete from members_order where id_no=" & id_no & ""
+                            cmd = New OleDb.OleDbCommand(Tmpstr, conn)
+                            cmd.ExecuteNonQuery()
+                            conn.Close()
+                        End If
                     Next
                     LoadData()
                 End If

@@ -121,7 +121,7 @@ Public Class OrderTests
         Assert.Equal("101,1,500.0,102,1", Harness.Scalar("select id_num || ',' || id_zt || ',' || id_money || ',' || id_from || ',' || id_user from members_order where id_no=" & no))
         Assert.Equal(0, f.TabControl1.SelectedIndex)
         Assert.Equal(3, f.DataGridView1.RowCount)
-        Assert.StartsWith("总共有3条记录", f.Label1.Text)
+        Assert.Equal("总共有3条记录，总计" & FormatCurrency(800, 2) & "元。", f.Label1.Text)
         Assert.Empty(Harness.Messages)
     End Sub
 
