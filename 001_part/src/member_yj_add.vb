@@ -232,7 +232,7 @@ Public Class member_yj_add
                         .Item("@id_time").Value = DateTimePicker1.Value.Date
                     End With
                     With mycom.Parameters
-                        .Add(New OleDbParameter("@id_day", OleDbType.Integer))
+                        .Add(New OleDbParameter("@id_day", OleDbType.Double))
                         .Item("@id_day").Value = TextBox1.Text
                     End With
                     With mycom.Parameters
@@ -301,8 +301,11 @@ Public Class member_yj_add
                         .Add(New OleDbParameter("@id_bz_txt", OleDbType.VarChar, 225))
                         .Item("@id_bz_txt").Value = RichTextBox1.Text
                     End With
-                    mycom.ExecuteNonQuery()
-                    myconn.Close()
+                    Try
+                        mycom.ExecuteNonQuery()
+                    Finally
+                        myconn.Close()
+                    End Try
                     ' The new record opens in the edit window by the id_no just written.
                     Me.Close()
                     Dim MyForm2 As New member_yj_edit(rowid)
@@ -328,7 +331,7 @@ Public Class member_yj_add
                     .Item("@id_time").Value = DateTimePicker1.Value.Date
                 End With
                 With mycom.Parameters
-                    .Add(New OleDbParameter("@id_day", OleDbType.Integer))
+                    .Add(New OleDbParameter("@id_day", OleDbType.Double))
                     .Item("@id_day").Value = TextBox1.Text
                 End With
                 With mycom.Parameters
@@ -589,7 +592,7 @@ Public Class member_yj_add
         End If
 
         If TextBox5.Text <> "" Then
-            If M_num = TextBox5.Text Then
+            If IsNumeric(TextBox5.Text) AndAlso M_num = TextBox5.Text Then
                 Button2.Enabled = True
             Else
                 Button2.Enabled = False
@@ -763,7 +766,7 @@ Public Class member_yj_add
         End If
 
         If TextBox9.Text <> "" Then
-            If M_num = TextBox9.Text Then
+            If IsNumeric(TextBox9.Text) AndAlso M_num = TextBox9.Text Then
                 Button4.Enabled = True
             Else
                 Button4.Enabled = False
