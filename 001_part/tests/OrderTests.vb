@@ -163,6 +163,8 @@ Public Class OrderTests
     <Fact>
     Public Sub OrderEditorSavesAndOpensTheMatchedMembersRecord()
         Orders()
+        Harness.Scalar("insert into members_admin (id, admin_name) values (2, '王红')")
+        Harness.Scalar("update members_order set id_user=2 where id_no=2")
         Dim f As New members_order_edit(2)
         f.Show()
         Assert.Equal("101的2号订单", f.Text)
@@ -175,7 +177,7 @@ Public Class OrderTests
             f.Button3.PerformClick()
         Next
         Assert.Equal({"无此牵线编号!", "牵线编号为数字!"}, Harness.Messages)
-        Assert.Equal(102L, Harness.Scalar("select id_from from members_order where id_no=2"))
+        Assert.Equal("102,2", Harness.Scalar("select id_from || ',' || id_user from members_order where id_no=2"))
     End Sub
 
     <Fact>
