@@ -116,10 +116,10 @@ Public Class order_main
         dgv.DataSource = gettb(selectsql, nCurrent, pageCurrent, pageSize, "members_order")
 
         Dim jine As Double = 0
-        ' The sum covers only the rows now in the grid, which is the first page. Paging does not
-        ' recompute it.
-        For i = 0 To DataGridView1.Rows.Count - 1
-            jine = jine + Convert.ToDouble(Replace(DataGridView1.Rows(i).Cells("id_money").Value.ToString, "￥", ""))
+        ' The sum covers every row of the result, not only the page now in the grid. Paging does
+        ' not recompute it.
+        For i = 0 To myDs.Tables(0).Rows.Count - 1
+            jine = jine + Convert.ToDouble(Replace(myDs.Tables(0).Rows(i)("id_money").ToString, "￥", ""))
         Next
         Label3.Text &= "，共计：" & FormatCurrency(jine, 2) & "元。"
     End Sub
@@ -370,6 +370,7 @@ Public Class order_main
         Dim b As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
         ' Numbers restart at 1 on each page, because the grid holds only one page of rows.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        b.Dispose()
     End Sub
 
 
@@ -386,8 +387,8 @@ Public Class order_main
         ' Only a numeric member number is put into the query text.
         If IsNumeric(str) Then
             sql = "select id_no,id_date,id_num,id_from_date,id_end_date,id_pay,id_pay_class,id_money,id_zt,id_user from members_order where id_num=" & str & " order by id_date desc"
-            LoadData(sql)
             Label3.Text = "编号为" & str & "：共有订单："
+            LoadData(sql)
         Else
             MessageBox.Show("会员编号为数字", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -433,6 +434,7 @@ Public Class order_main
                     Dim myconn As New OleDb.OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
                     Dim mycom As OleDb.OleDbCommand
                     For i = 0 To DataGridView1.SelectedRows.Count - 1 Step +1
+                        If CInt(DataGridView1.SelectedRows(i).Cells("id_zt").Value) <> 1 Then Continue For
                         ' Cells(0) is id_no, because it is first in the SELECT list.
                         myid_no = DataGridView1.SelectedRows(i).Cells(0).Value
                         myconn.Open()
@@ -457,8 +459,8 @@ Public Class order_main
                     If strLen > 0 Then
                         If IsNumeric(findStr) Then
                             strDelete = "select id_no,id_date,id_num,id_from_date,id_end_date,id_pay,id_pay_class,id_money,id_zt,id_user from members_order where id_num=" & findStr & " order by id_date desc"
-                            LoadData(strDelete)
                             Label3.Text = "编号为" & findStr & "：共有订单："
+                            LoadData(strDelete)
                         End If
                         Exit Sub
 

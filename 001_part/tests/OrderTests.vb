@@ -50,7 +50,7 @@ Public Class OrderTests
         Next
         Assert.Equal({"请输入会员编号", "会员编号为数字"}, Harness.Messages)
         Assert.Equal(2, f.DataGridView1.RowCount)
-        Assert.Equal("编号为101：共有订单：", f.Label3.Text)
+        Assert.Equal("编号为101：共有订单：2条，共计：" & FormatCurrency(300, 2) & "元。", f.Label3.Text)
     End Sub
 
     <Fact>
@@ -101,6 +101,21 @@ Public Class OrderTests
         Assert.Equal({"订单记录只能删除‘进行中’的！", "您确定要删除约见信息吗？"}, Harness.Messages)
         Assert.Equal("2,3", Harness.Scalar("select group_concat(cast(id_no as int), ',') from members_order"))
         Assert.Equal(2, f.DataGridView1.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingSeveralSelectedOrdersKeepsTheFinishedOnes()
+        For Each open As Func(Of Form) In New Func(Of Form)() {Function() New order_main, Function() New member_order(101)}
+            Orders()
+            Dim f As Form = open()
+            f.Show()
+            If TypeOf f Is order_main Then Pick(f, Nothing, "root0")
+            Dim grid As DataGridView = CType(f.Controls.Find("DataGridView1", True)(0), DataGridView)
+            grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CDbl(r.Cells("id_no").Value) = 1).Cells(0)
+            grid.SelectAll()
+            CType(f.Controls.Find(If(TypeOf f Is order_main, "Button4", "Button2"), True)(0), Button).PerformClick()
+            Assert.Equal("2,3", Harness.Scalar("select group_concat(cast(id_no as int), ',') from members_order"))
+        Next
     End Sub
 
     <Fact>
