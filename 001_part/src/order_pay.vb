@@ -25,7 +25,7 @@ Public Class order_pay
         cmd = New System.Data.OleDb.OleDbCommand(sql, conn)
         reader = cmd.ExecuteReader()
         While reader.Read()
-            xml = xml & "<list id='" & reader(0) & "' info='" & reader(1) & "'>" & Chr(13) & Chr(10)
+            xml = xml & "<list id='" & reader(0) & "' info='" & System.Security.SecurityElement.Escape(reader(1).ToString()) & "'>" & Chr(13) & Chr(10)
 
             xml = xml + "</list>" + Chr(13) + Chr(10)
 

@@ -162,6 +162,17 @@ Public Class LookupTests
         Assert.Contains("info='新项'", IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "xml", file), Text.Encoding.GetEncoding("GB2312")))
     End Sub
 
+    <Fact>
+    Public Sub ListFileStaysReadableWithAnApostropheInAName()
+        Dim f As Form = Open("order_pay")
+        Answer("order_pay_add", "A'B")
+        Click(f, "Button1")
+        Click(f, "Button5")
+        Dim doc As New Xml.XmlDocument
+        doc.Load(IO.Path.Combine(Application.StartupPath, "xml", "orderpay.xml"))
+        Assert.NotNull(doc.SelectSingleNode("//list[@info=""A'B""]"))
+    End Sub
+
     <Theory>
     <InlineData("data_money", "data_money_add", "data_money_edit")>
     <InlineData("data_car", "data_car_add", "data_car_edit")>
