@@ -32,6 +32,7 @@ Public Class order_pay_add
             intOrder = 0
             intID = 0
             intTemp = 0
+            Try
             conn.Open()
             sql = "select max(id_order) from order_pay"
             cmd = New System.Data.OleDb.OleDbCommand(sql, conn)
@@ -72,11 +73,14 @@ Public Class order_pay_add
             cmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id", OleDbType.Integer))
             cmd.Parameters("@id").Value = intID
             cmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id_name", OleDbType.VarChar))
-            cmd.Parameters("@id_name").Value = Me.TextBox1.Text
+            cmd.Parameters("@id_name").Value = intName
             cmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id_order", OleDbType.Integer))
             cmd.Parameters("@id_order").Value = intOrder
             cmd.ExecuteNonQuery()
             conn.Close()
+            Finally
+                conn.Close()
+            End Try
             Me.Close()
             ' The caller reloads its grid only when ShowDialog returns OK.
             Me.DialogResult = DialogResult.OK
