@@ -29,16 +29,19 @@ Public Class order_pay_edit
         myConnection = New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
         Dim mySQL As String = ""
         myConnection.Open()
+        Try
         mySQL = "update order_pay set id_name=@id_name where id=@id"
         Command = New OleDbCommand(mySQL, myConnection)
         ' OleDb binds parameters by position, not name, so @id_name must be added before @id to
         ' match the placeholders in the statement.
         Command.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        Command.Parameters("@id_name").Value = TextBox1.Text
+        Command.Parameters("@id_name").Value = strName
         Command.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         Command.Parameters("@id").Value = MemberId
         Command.ExecuteNonQuery()
+        Finally
         myConnection.Close()
+        End Try
         Me.Close()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
