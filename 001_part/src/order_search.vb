@@ -11,7 +11,7 @@ Public Class order_search
         If CheckBox1.Checked Then
             ' Equal dates are allowed. The dates go in as yyyy-MM-dd between # marks, the date
             ' literal form of the OleDb source.
-            If DateTimePicker1.Value > DateTimePicker2.Value Then
+            If DateTimePicker1.Value.Date > DateTimePicker2.Value.Date Then
                 MessageBox.Show("‘下单时间’时间二必须大于时间一", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 DateTimePicker2.Focus()
                 Exit Sub
@@ -209,10 +209,11 @@ Public Class order_search
     End Sub
 
     Private Sub DataGridView1_RowPostPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-        Dim linebrush As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
-        ' Draws a 1-based row number in the row header. The first data row shows 1.
-        e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), _
-            DataGridView1.DefaultCellStyle.Font, linebrush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        Using linebrush As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+            ' Draws a 1-based row number in the row header. The first data row shows 1.
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), _
+                DataGridView1.DefaultCellStyle.Font, linebrush, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        End Using
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
