@@ -26,7 +26,7 @@ Public Class order_service
         While DataReader.Read()
             ' One list element per item, with id and info attributes, written in id_order order so
             ' other screens show the items in the same order as this grid.
-            sqlstr += "<list id='" & DataReader(0) & "' info='" & DataReader(1) & "'>" & vbCrLf
+            sqlstr += "<list id='" & DataReader(0) & "' info='" & System.Security.SecurityElement.Escape(DataReader(1).ToString()) & "'>" & vbCrLf
             sqlstr += "</list>" & vbCrLf
         End While
         constr.Close()
@@ -134,7 +134,7 @@ Public Class order_service
             Dim id, x, i, min As Integer
             id = DataGridView1.CurrentRow.Cells("id").Value
             i = DataGridView1.CurrentRow.Cells("id_order").Value
-            x = i - 1
+            x = NeighbourOrder("order_service", i, True)
             min = 1
             constr.Open()
             Dim strSQL As String
@@ -167,8 +167,8 @@ Public Class order_service
                 command11.ExecuteNonQuery()
 
 
-                ' If no row holds x, nothing changes here and the selected row simply takes x.
-                strSQL = "Update  order_service set id_order=id_order+1 where id_order=" & x & ""
+                ' x is the nearest id_order above i, so the row there takes i and the selected row takes x.
+                strSQL = "Update  order_service set id_order=" & i & " where id_order=" & x & ""
                 Dim command1 As New OleDbCommand(strSQL, constr)
                 command1.ExecuteNonQuery()
 
@@ -190,7 +190,7 @@ Public Class order_service
             Dim id, x, i, max As Integer
             id = DataGridView1.CurrentRow.Cells("id").Value
             i = DataGridView1.CurrentRow.Cells("id_order").Value
-            x = i + 1
+            x = NeighbourOrder("order_service", i, False)
             max = 1
             constr.Open()
             Dim strSQL As String
@@ -220,7 +220,7 @@ Public Class order_service
                 command11.ExecuteNonQuery()
 
 
-                strSQL = "Update order_service set id_order=id_order-1 where id_order=" & x & ""
+                strSQL = "Update order_service set id_order=" & i & " where id_order=" & x & ""
                 Dim command1 As New OleDbCommand(strSQL, constr)
                 command1.ExecuteNonQuery()
 
