@@ -22,6 +22,7 @@ Public Class order_service_add
             TextBox1.Focus()
         Else
             constr = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+            Try
 
             Dim sql As String = ""
             Dim order As Integer = 0
@@ -66,7 +67,7 @@ Public Class order_service_add
             command.Parameters("@id").Value = i
 
             command.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-            command.Parameters("@id_name").Value = TextBox1.Text
+            command.Parameters("@id_name").Value = bh
 
             command.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
             command.Parameters("@id_order").Value = order
@@ -76,6 +77,9 @@ Public Class order_service_add
             Me.Close()
             ' The owner window reloads its list only when this is OK.
             Me.DialogResult = DialogResult.OK
+            Finally
+                constr.Close()
+            End Try
         End If
     End Sub
 
