@@ -15,11 +15,12 @@ Public Class party_SMS
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim Mycon As OleDbConnection = Nothing
         Try
             ' This only shows that some network interface is up; an unreachable service makes
             ' SendEx throw into the Catch.
             If System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable() = True Then
-                Dim Mycon As New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+                Mycon = New OleDbConnection(System.Configuration.ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
                 Dim Sbxx_sql As String = ""
                 Dim rw As DialogResult
                 rw = MessageBox.Show("确定要发送短信吗？", "星辰婚介管理软件", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -72,6 +73,10 @@ Public Class party_SMS
                     SMS_uu1 = basicTool.getPageCount(RichTextBox1.Text) * SMS_uu1
                     If SMS_uu < SMS_uu1 Then
                         MessageBox.Show("预付款不足，请充值!", "星辰婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        Button1.Enabled = True
+                        Button1.FlatStyle = FlatStyle.Standard
+                        DataGridView1.AllowUserToAddRows = False
+                        DataGridView2.AllowUserToAddRows = False
                         Exit Sub
                     End If
                     Mycon.Open()
@@ -90,7 +95,11 @@ Public Class party_SMS
                     End If
                     Mycon.Close()
                     For rj = 0 To rt
-                        If DataGridView1.Rows(rj).IsNewRow Then Exit For
+                        ' As sent rows are removed, higher indices slide onto the placeholder
+                        ' row; the loop stops when it reaches that row.
+                        If DataGridView1.Rows(rj).IsNewRow Then
+                            Exit For
+                        End If
                         ' A cloned DataGridViewRow carries no cell values, so they are copied one
                         ' by one below. The copy must be taken before the RemoveAt further down,
                         ' while index rj still points at this participant.
@@ -107,11 +116,6 @@ Public Class party_SMS
                         RichTextBox2.Text = "正在向" & SMS_DestNumber & "发送。。。。"
                         Dim resp As com._jalvobex.sms.SendExResp = sms.SendEx(SMS_UserID, SMS_Psd, SMS_MsgContent, SMS_DestNumber, SMS_SendTime, SMS_SubNumber, SMS_Signature, SMS_BizType, SMS_ExtCode)
                         If resp.Result = 0 Then
-                            ' As sent rows are removed, higher indices slide onto the placeholder
-                            ' row; the loop stops when it reaches that row.
-                            If DataGridView1.Rows(rj).IsNewRow Then
-                                Exit For
-                            End If
                             Mycon.Open()
                             ' The balance (id_uu) and the unit price (SMS_uu) are read again for
                             ' every recipient, so each deduction starts from the stored balance.
@@ -238,6 +242,11 @@ Public Class party_SMS
                 MessageBox.Show("你的电脑没有连接网络！", "星辰婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
+            If Mycon IsNot Nothing Then Mycon.Close()
+            Button1.Enabled = True
+            Button1.FlatStyle = FlatStyle.Standard
+            DataGridView1.AllowUserToAddRows = False
+            DataGridView2.AllowUserToAddRows = False
             MessageBox.Show("短信操作出错，请联系管理员！", "星辰婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
@@ -373,6 +382,7 @@ Public Class party_SMS
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
         Dim b As SolidBrush = New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
         e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        b.Dispose()
     End Sub
 
     Private Sub DataGridView2_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
@@ -387,6 +397,7 @@ Public Class party_SMS
     Private Sub DataGridView2_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView2.RowPostPaint
         Dim b As SolidBrush = New SolidBrush(DataGridView2.RowHeadersDefaultCellStyle.ForeColor)
         e.Graphics.DrawString((e.RowIndex + 1).ToString(CultureInfo.CurrentUICulture), DataGridView2.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        b.Dispose()
     End Sub
 
     Private Sub RichTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged
