@@ -22,7 +22,7 @@ Public Class party_hztj
     Private Sub party_hztj_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim cnn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
-        Dim DataReader As OleDbDataReader
+        Dim DataReader As OleDbDataReader = Nothing
         RichTextBox1.Text = msg
 
         Dim all_man, all_no, all_yes, all_need, all_come As Integer
@@ -33,6 +33,7 @@ Public Class party_hztj
         all_need = 0
         all_come = 0
 
+        Try
         cnn.Open()
         Dim cmd As New OleDbCommand(sql, cnn)
 
@@ -45,7 +46,10 @@ Public Class party_hztj
             all_need += DataReader.Item("id_all_need")
             all_come += DataReader.Item("id_all_come")
         End While
-        cnn.Close()
+        Finally
+            If DataReader IsNot Nothing Then DataReader.Close()
+            cnn.Close()
+        End Try
 
         ' With no members every share would divide by zero, so only the headings are shown.
         If all_man = 0 Then
