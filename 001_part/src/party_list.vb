@@ -31,13 +31,16 @@ Public Class party_list
         DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         Dim conn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
         conn.Open()
+        Try
         Dim da As New OleDbDataAdapter(sql, conn)
         Dim ds As New DataSet
         da.Fill(ds)
         ' Setting DataSource is what generates the columns, so the header and width settings must
         ' come after this line.
         DataGridView1.DataSource = ds.Tables(0)
+        Finally
         conn.Close()
+        End Try
 
 
         DataGridView1.Columns("id").HeaderText = "编号"
@@ -83,10 +86,11 @@ Public Class party_list
 
 
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-        Dim sb As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+        Using sb As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
         ' Draws a 1-based position number in the row header, 20 px right and 4 px down from the
         ' row's corner. This is the display order, not the event id.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        End Using
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -122,6 +126,7 @@ Public Class party_list
                 Dim conn As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
                 Dim sql As String = ""
                 conn.Open()
+                Try
 
                 ' The event row is deleted first. Its detail rows in members_partyxx, linked by
                 ' id_id, are then deleted on the same connection.
@@ -133,7 +138,9 @@ Public Class party_list
                 comm = New OleDbCommand(sql, conn)
                 comm.ExecuteNonQuery()
 
+                Finally
                 conn.Close()
+                End Try
                 sql = "select id,id_open_date,id_title,id_all_man,id_all_No,id_all_yes,id_all_need,id_all_come from members_party order by id desc"
                 loadData(sql)
             End If
