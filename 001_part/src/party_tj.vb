@@ -27,6 +27,7 @@ Public Class party_tj
         ah = 0
         allx = 0
 
+        Try
         DNS.Open()
         SQL = "select count(*) from members_partyxx where id_id=?"
         CMD = New OleDbCommand(SQL, DNS)
@@ -70,6 +71,9 @@ Public Class party_tj
             allx = rs.Item(0)
         End If
         DNS.Close()
+        Finally
+            DNS.Dispose()
+        End Try
 
         Label1.Text = "本次活动通知的总共人数：" & al & vbLf & vbLf
         ' Every share divides by the total al. If this id has no records, al is 0 and the ratios
