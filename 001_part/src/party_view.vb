@@ -141,7 +141,7 @@ Public Class party_view
 
         ' Index 6 is the unbound "再联" checkbox inserted by data_bind_grid1. The bound
         ' id_contact_zt column is shifted to 7 and hidden.
-        If Me.DataGridView1.CurrentCell.ColumnIndex = 6 Then
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex = 6 Then
             ' The hidden cell counts as Selected only because the grid uses FullRowSelect.
             If Me.DataGridView1.CurrentRow.Cells("id_contact_zt").Selected Then
                 ' Any value other than 0 is treated as set and flips back to 0.
@@ -185,13 +185,13 @@ Public Class party_view
 
                 value = DataGridView1.CurrentCell.Value.ToString()
 
-                ' Only the codes "1" to "3" preset the combo. Any other stored value leaves the
-                ' previous selection showing.
-                If (value = "1") Then
+                ' The codes "1" to "3" or their display text preset the combo. Any other stored
+                ' value leaves the previous selection showing.
+                If (value = "1" OrElse value = "没人接听") Then
                     cmb_Temp.Text = "没人接听"
-                ElseIf (value = "2") Then
+                ElseIf (value = "2" OrElse value = "系电话无效") Then
                     cmb_Temp.Text = "系电话无效"
-                ElseIf (value = "3") Then
+                ElseIf (value = "3" OrElse value = "不方便接听") Then
                     cmb_Temp.Text = "不方便接听"
                 End If
 
@@ -312,7 +312,11 @@ Public Class party_view
         Me.DataGridView1.Columns("id_reason").HeaderText = "没联系上原因"
         Me.DataGridView1.Columns("id_reason").Width = ("80")
 
+        If Me.DataGridView1.Columns.Contains("chk_contact") Then
+            Me.DataGridView1.Columns.Remove("chk_contact")
+        End If
         Dim tf1 As New DataGridViewCheckBoxColumn()
+        tf1.Name = "chk_contact"
         tf1.HeaderText = "再联"
         tf1.Width = ("40")
         tf1.ReadOnly = True
@@ -363,7 +367,14 @@ Public Class party_view
         Me.DataGridView2.Columns("id_tel").Width = ("75")
         Me.DataGridView2.Columns("id_sj").HeaderText = "手机"
         Me.DataGridView2.Columns("id_sj").Width = ("75")
+        If Me.DataGridView2.Columns.Contains("chk_need") Then
+            Me.DataGridView2.Columns.Remove("chk_need")
+        End If
+        If Me.DataGridView2.Columns.Contains("chk_come") Then
+            Me.DataGridView2.Columns.Remove("chk_come")
+        End If
         Dim tf1 As New DataGridViewCheckBoxColumn()
+        tf1.Name = "chk_need"
         tf1.HeaderText = "愿意到"
         tf1.Width = ("50")
         tf1.ReadOnly = True
@@ -376,6 +387,7 @@ Public Class party_view
         Me.DataGridView2.Columns(5).Visible = False
 
         Dim tf2 As New DataGridViewCheckBoxColumn()
+        tf2.Name = "chk_come"
         tf2.HeaderText = "实际到"
         tf2.Width = ("50")
         tf2.ReadOnly = True
@@ -424,8 +436,9 @@ Public Class party_view
     ''' corner.
     ''' </summary>
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-        Dim b As New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
-        e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), Me.DataGridView1.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        Using b As New SolidBrush(Me.DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), Me.DataGridView1.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        End Using
 
     End Sub
     ''' <summary>
@@ -475,7 +488,7 @@ Public Class party_view
 
         Dim cmd_str As String = ""
 
-        If Me.DataGridView2.CurrentCell.ColumnIndex = 7 Then
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex = 7 Then
             If Me.DataGridView2.CurrentRow.Cells("id_need").Selected Then
                 If Me.DataGridView2.CurrentRow.Cells("id_need").Value = 0 Then
                     Me.DataGridView2.CurrentRow.Cells("id_need").Value = 1
@@ -498,7 +511,7 @@ Public Class party_view
 
                 End If
             End If
-        ElseIf Me.DataGridView2.CurrentCell.ColumnIndex = 8 Then
+        ElseIf e.RowIndex >= 0 AndAlso e.ColumnIndex = 8 Then
             If Me.DataGridView2.CurrentRow.Cells("id_come").Selected Then
                 If Me.DataGridView2.CurrentRow.Cells("id_come").Value = 0 Then
                     Me.DataGridView2.CurrentRow.Cells("id_come").Value = 1
@@ -524,8 +537,9 @@ Public Class party_view
         End If
     End Sub
     Private Sub DataGridView2_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView2.RowPostPaint
-        Dim b As New SolidBrush(Me.DataGridView2.RowHeadersDefaultCellStyle.ForeColor)
-        e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), Me.DataGridView2.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        Using b As New SolidBrush(Me.DataGridView2.RowHeadersDefaultCellStyle.ForeColor)
+            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), Me.DataGridView2.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 10, e.RowBounds.Location.Y + 4)
+        End Using
 
     End Sub
     ''' <summary>
