@@ -40,6 +40,7 @@ Public Class print_da
         Else
             If lenname > 0 Then
                 If IsNumeric(Me.TextBox1.Text) Then
+                    Try
                     connection.Open()
                     sqlstr = "select id_num,id_truename from members_user where id_num=" & CInt(Me.TextBox1.Text) & ""
                     command = New OleDbCommand(sqlstr, connection)
@@ -55,7 +56,10 @@ Public Class print_da
                         Me.Button1.Enabled = False
                         MessageBox.Show("你输入的会员编号" & Me.TextBox1.Text & "不存在", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
-                    connection.Close()
+                    Finally
+                        If reader IsNot Nothing Then reader.Close()
+                        connection.Close()
+                    End Try
                 Else
                     MessageBox.Show("会员编号格式不正确", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
@@ -99,6 +103,7 @@ Public Class print_da
         Dim truename As String = "&&"
         If lenname > 0 Then
             If IsNumeric(Me.TextBox1.Text) Then
+                Try
                 connection.Open()
                 sqlstr = "select id_truename from members_user where id_num=" & CInt(Me.TextBox1.Text) & ""
                 command = New OleDbCommand(sqlstr, connection)
@@ -106,7 +111,10 @@ Public Class print_da
                 If reader.Read Then
                     truename = reader(0)
                 End If
-                connection.Close()
+                Catch ex As OverflowException
+                Finally
+                    connection.Close()
+                End Try
             End If
         End If
         ' Button1 is enabled only while the number and the name belong to the same record. Both
@@ -128,6 +136,7 @@ Public Class print_da
         Dim lenname As Integer = Len(truename)
         ' Stays 0 when the name is blank or not found.
         Dim num As Integer = 0
+        Dim found As Boolean = False
         If lenname > 0 Then
             connection.Open()
             sqlstr = "select id_num  from members_user where id_truename=?"
@@ -136,11 +145,12 @@ Public Class print_da
             reader = command.ExecuteReader
             If reader.Read Then
                 num = CInt(reader(0))
+                found = True
             End If
             connection.Close()
         End If
         ' Comparing an Integer with a String here compares numerically, so "007" matches 7.
-        If IsNumeric(Me.TextBox1.Text) AndAlso num = Me.TextBox1.Text Then
+        If found AndAlso IsNumeric(Me.TextBox1.Text) AndAlso num = Me.TextBox1.Text Then
             Me.Button1.Enabled = True
         Else
             Me.Button1.Enabled = False
