@@ -47,23 +47,27 @@ Public Class print_rh
         If trimLen > 0 Then
             If IsNumeric(TextBox1.Text) Then
                 conn.Open()
-                str = "select id_num,id_truename from members_user where id_num=" & CInt(TextBox1.Text) & ""
-                cmd = New OleDb.OleDbCommand(str, conn)
-                rs = cmd.ExecuteReader
-                If rs.Read Then
-                    ' Setting the name raises TextBox2_TextChanged, which checks the pair again;
-                    ' the next line then enables printing whatever that check decided.
-                    TextBox2.Text = rs("id_truename")
-                    Button1.Enabled = True
-                Else
-                    TextBox2.Focus()
-                    ' Clearing the name raises TextBox2_TextChanged, which leaves printing
-                    ' disabled.
-                    TextBox2.Text = ""
-                    Button1.Enabled = False
-                    MessageBox.Show("你输入的会员编号" & TextBox1.Text & "不存在", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                End If
-                conn.Close()
+                Try
+                    str = "select id_num,id_truename from members_user where id_num=" & CInt(TextBox1.Text) & ""
+                    cmd = New OleDb.OleDbCommand(str, conn)
+                    rs = cmd.ExecuteReader
+                    If rs.Read Then
+                        ' Setting the name raises TextBox2_TextChanged, which checks the pair again;
+                        ' the next line then enables printing whatever that check decided.
+                        TextBox2.Text = rs("id_truename")
+                        Button1.Enabled = True
+                    Else
+                        TextBox2.Focus()
+                        ' Clearing the name raises TextBox2_TextChanged, which leaves printing
+                        ' disabled.
+                        TextBox2.Text = ""
+                        Button1.Enabled = False
+                        MessageBox.Show("你输入的会员编号" & TextBox1.Text & "不存在", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    End If
+                Finally
+                    If rs IsNot Nothing Then rs.Close()
+                    conn.Close()
+                End Try
             Else
                 MessageBox.Show("会员编号格式不正确", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -108,7 +112,7 @@ Public Class print_rh
         Dim strName As String = "&&"
 
         If trimLen > 0 Then
-            If IsNumeric(TextBox1.Text) Then
+            If IsNumeric(TextBox1.Text) AndAlso Math.Round(CDbl(TextBox1.Text)) <= Integer.MaxValue AndAlso Math.Round(CDbl(TextBox1.Text)) >= Integer.MinValue Then
                 conn.Open()
                 str = "select id_truename from members_user where id_num=" & CInt(TextBox1.Text) & ""
                 cmd = New OleDb.OleDbCommand(str, conn)
