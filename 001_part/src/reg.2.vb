@@ -575,6 +575,8 @@ Partial Public Class reg
         ' With the province placeholder selected, no query runs. A "请选择" entry is inserted at the
         ' top of the city list and selected.
         If ComboBox8.SelectedValue = 0 Then
+            conn.Close()
+            ComboBox9.DataSource = Nothing
             ComboBox9.Items.Insert(0, "请选择")
             ComboBox9.SelectedIndex = 0
 
@@ -614,6 +616,7 @@ Partial Public Class reg
         strSql = ""
         conn.Open()
         If ComboBox9.SelectedValue = 0 Then
+            conn.Close()
         Else
             strSql = "select * from members_ads where parentid=? order by Node_class asc"
             da = New OleDbDataAdapter(strSql, conn)
