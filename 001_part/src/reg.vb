@@ -53,7 +53,7 @@ Partial Public Class reg
     Private Sub reg_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             If TextBox1.Enabled = False Then
-                Dim sqlConnection As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
+                Using sqlConnection As New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
                 Dim sql As String = ""
                 If TextBox1.Text = "" Then
                     TextBox1.Text = 0
@@ -82,6 +82,7 @@ Partial Public Class reg
 
 
                 End If
+                End Using
             End If
         Catch ex As Exception
 
