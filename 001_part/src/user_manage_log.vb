@@ -36,13 +36,16 @@ Public Class user_manage_log
         ' The DNS setting holds only the database file path; the Jet provider is prefixed here.
         Dim conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;data source=" + ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
         conn.Open()
+        Try
 
         Dim da As New OleDbDataAdapter(sql, conn)
         Dim ds As New DataSet()
         da.Fill(ds)
 
         DataGridView1.DataSource = ds.Tables(0)
+        Finally
         conn.Close()
+        End Try
 
         ' These column names must match the select list of both queries.
         DataGridView1.Columns("pass").HeaderText = "登录者"
@@ -71,8 +74,9 @@ Public Class user_manage_log
     End Sub
     Private Sub DataGridView1_RowPostPaint(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1.RowPostPaint
-        Dim b As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
+        Using b As New SolidBrush(DataGridView1.RowHeadersDefaultCellStyle.ForeColor)
         ' RowIndex is zero-based, so the first row is numbered 1.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), Me.DataGridView1.DefaultCellStyle.Font, b, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+        End Using
     End Sub
 End Class
