@@ -16,6 +16,7 @@ Public Class user_mangage_edit
             CheckBox1.Enabled = False
             CheckBox11.Enabled = False
         End If
+        Try
         sqlConn.Open()
         sql = "select * from members_admin where id=" & MemberId & ""
         Dim sqlCmd As New OleDb.OleDbCommand(sql, sqlConn)
@@ -104,7 +105,9 @@ Public Class user_mangage_edit
                 CheckBox16.Checked = False
             End If
         End If
-        sqlConn.Close()
+        Finally
+            sqlConn.Close()
+        End Try
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
