@@ -31,6 +31,7 @@ Public Class vouchers_edit
         Dim sqlstr As String = ""
         con = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString())
         con.Open()
+        Try
         sqlstr = "select * from members_vouchers where id=" & MemberId & ""
         cmd = New OleDbCommand(sqlstr, con)
         reader = cmd.ExecuteReader()
@@ -79,7 +80,9 @@ Public Class vouchers_edit
                 CheckBox2.Checked = False
             End If
         End If
-        con.Close()
+        Finally
+            con.Close()
+        End Try
     End Sub
     Private Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
         TextBox1.Text = basic.ToDBC(TextBox1.Text)
@@ -127,6 +130,7 @@ Public Class vouchers_edit
         sex = "" : sj = ""
         Dim age, lx As Integer
         age = 0 : lx = 0
+        Try
         ' Member mode copies name, sex, age and phone from members_user. Walk-in mode takes them
         ' from the boxes and sets lx to 1.
         If CheckBox1.Checked = True Then
@@ -243,5 +247,8 @@ Public Class vouchers_edit
         ' This is reached only after the update has run. It closes the modal form and tells the
         ' caller to refresh.
         Me.DialogResult = DialogResult.OK
+        Finally
+            conn.Close()
+        End Try
     End Sub
 End Class
