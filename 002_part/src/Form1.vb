@@ -84,6 +84,13 @@ Public Class Form1
                 ' The host is resolved before anything is written, so a failed lookup throws here
                 ' and leaves the config file untouched.
                 Dim ipHost As IPHostEntry = Dns.GetHostEntry(strName)
+                strIp = ipHost.AddressList(0).ToString
+                For Each ipAddr As IPAddress In ipHost.AddressList
+                    If Not ipAddr.IsIPv6LinkLocal Then
+                        strIp = ipAddr.ToString
+                        Exit For
+                    End If
+                Next
 
                 ' The chosen folder must hold the file mydb.mdb, because that name is appended to
                 ' it.
@@ -93,18 +100,18 @@ Public Class Form1
                 ' existing entry is silently not written.
                 UpdateConfig_dns_conn("DNS", strNetConnection)
 
-                ' Only the first resolved address is used. The same address goes into DSN2, RegIp
+                ' Only the first resolved address that is not IPv6 link-local is used. The same address goes into DSN2, RegIp
                 ' and the message below.
-                strNetPythonConnection = "Data Source=" & ipHost.AddressList(0).ToString & ";Initial Catalog=12925;Integrated Security=SSPI;"
+                strNetPythonConnection = "Data Source=" & strIp & ";Initial Catalog=12925;Integrated Security=SSPI;"
 
                 UpdateConfig_dns_conn("DSN2", strNetPythonConnection)
 
                 ' RegCopy 1 means network mode. Form1_Load reads it back to pick the radio button.
                 UpdateConfig("RegCopy", 1)
-                UpdateConfig("RegIp", ipHost.AddressList(0).ToString)
+                UpdateConfig("RegIp", strIp)
                 UpdateConfig("RegPath", TextBox1.Text)
                 Dim msgIcon As Windows.Forms.MessageBoxIcon = MessageBoxIcon.Information
-                MessageBox.Show("服务器电脑为" & ipHost.AddressList(0).ToString & "的网络数据设置已经成功。", "红豆婚介管理软件", MessageBoxButtons.OK, msgIcon)
+                MessageBox.Show("服务器电脑为" & strIp & "的网络数据设置已经成功。", "红豆婚介管理软件", MessageBoxButtons.OK, msgIcon)
                 Me.Close()
             End If
 
@@ -614,9 +621,9 @@ Public Class Form1
             cmd.ExecuteNonQuery()
             myConnection.Close()
         Catch ex As Exception
-
+            myConnection.Close()
         End Try
-        ' This message is shown whatever happened above, because every Catch is empty.
+        ' This message is shown whatever happened above, because no Catch reports an error.
         Dim msgIcon As Windows.Forms.MessageBoxIcon = MessageBoxIcon.Information
         MessageBox.Show("数据库升级成功。", "红豆婚介管理软件", MessageBoxButtons.OK, msgIcon)
 
