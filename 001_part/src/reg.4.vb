@@ -588,7 +588,7 @@ Partial Public Class reg
         RunMemberSql("insert into members_user (" & String.Join(",", cols) & ") values (" & String.Join(",", cols.Select(Function(x) "?")) & ")", vals)
         ' A photo set as default in 个人相册 before the row existed goes on it now, as 设为缺省 stores it.
         pic_load()
-        If Button1.Enabled Then RunMemberSql("update members_user set id_photo=?,id_photo_zt=3 where id_num=?", New List(Of Object)({image_1, CInt(n)}))
+        If Button1.Enabled Then RunMemberSql("update members_user set id_photo=?,id_photo_zt=3,id_photo_dj=? where id_num=?", New List(Of Object)({image_1, Scalar("select id_dj from members_photo where id_num=? and id_class=1", CInt(n)), CInt(n)}))
         MessageBox.Show("会员档案保存成功！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.Close()
     End Sub

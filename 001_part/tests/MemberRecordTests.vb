@@ -45,10 +45,10 @@ Public Class MemberRecordTests
         f.CheckedListBox1.SetItemChecked(0, True)
         Dim png As New IO.MemoryStream
         Call New Bitmap(2, 2).Save(png, Imaging.ImageFormat.Png)
-        Harness.Scalar("insert into members_photo (id_num,id_class,id_sam_pic) values (1001,1,X'" & BitConverter.ToString(png.ToArray()).Replace("-", "") & "')")
+        Harness.Scalar("insert into members_photo (id_num,id_class,id_dj,id_sam_pic) values (1001,1,2,X'" & BitConverter.ToString(png.ToArray()).Replace("-", "") & "')")
         f.ToolStripButton1.PerformClick()
         Assert.Equal({"会员档案保存成功！"}, Harness.Messages)
-        Assert.Equal(3L, Harness.Scalar("select id_photo_zt from members_user where id_num=1001 and length(id_photo)>0"))
+        Assert.Equal("3|2", Harness.Scalar("select id_photo_zt||'|'||id_photo_dj from members_user where id_num=1001 and length(id_photo)>0"))
         Assert.Equal("张小红|f|1990-03-25|马|白羊|13912345678|1|1|101|10101", Harness.Scalar("select id_truename||'|'||id_sex||'|'||id_birth||'|'||id_anas||'|'||id_star||'|'||id_sj||'|'||id_mingzu||'|'||id_city1||'|'||id_city2||'|'||id_ads2 from members_user where id_num=1001"))
         Assert.StartsWith("1|20|79|0|150|189|", CStr(Harness.Scalar("select id_DNA from members_user where id_num=1001")))
         Assert.True(f.IsDisposed)
