@@ -79,7 +79,7 @@ Public Class data_family_edit
         '增加数据表格操作参数
         dbcomm.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
         ' The stored value is the text as typed, not the trimmed copy measured above.
-        dbcomm.Parameters("@id_name").Value = TextBox1.Text
+        dbcomm.Parameters("@id_name").Value = str_member2_family
         dbcomm.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         dbcomm.Parameters("@id").Value = MemberId
         dbcomm.ExecuteNonQuery()

@@ -50,7 +50,7 @@ Public Class data_work_edit
         command.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id_name", Data.OleDb.OleDbType.VarChar))
         ' The checks above use the trimmed text, so a name of only spaces counts as empty; the
         ' value stored here is the text as typed.
-        command.Parameters("@id_name").Value = TextBox1.Text
+        command.Parameters("@id_name").Value = Trim(TextBox1.Text)
 
         command.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id", Data.OleDb.OleDbType.Integer))
         command.Parameters("@id").Value = MemberId

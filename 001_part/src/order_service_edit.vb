@@ -28,7 +28,7 @@ Public Class order_service_edit
         myConnection.Open()
         Command = New OleDbCommand("update order_service set id_name=@id_name where id=@id", myConnection)
         Command.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        Command.Parameters("@id_name").Value = TextBox1.Text
+        Command.Parameters("@id_name").Value = Trim(TextBox1.Text)
         Command.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         Command.Parameters("@id").Value = MemberId
         Command.ExecuteNonQuery()
