@@ -61,7 +61,7 @@ Public Class Main
         mydr = mycmd.ExecuteReader()
         Do While mydr.Read
             ' vbCr & vbLf is the same pair as vbCrLf.
-            xmlStr_class_list &= "<list id='" & mydr(0) & "' info='" & mydr(1) & "'>" & vbCr & vbLf
+            xmlStr_class_list &= "<list id='" & mydr(0) & "' info='" & System.Security.SecurityElement.Escape(mydr(1).ToString()) & "'>" & vbCr & vbLf
             xmlStr_class_list += "</list>" & vbCrLf
         Loop
         conn.Close()
@@ -77,7 +77,7 @@ Public Class Main
         mycmd = New OleDbCommand(sql_str, conn)
         mydr = mycmd.ExecuteReader()
         Do While mydr.Read
-            xmlStr_Admin_list &= "<list id='" & mydr(0) & "' info='" & mydr(1) & "'>" & vbCr & vbLf
+            xmlStr_Admin_list &= "<list id='" & mydr(0) & "' info='" & System.Security.SecurityElement.Escape(mydr(1).ToString()) & "'>" & vbCr & vbLf
             xmlStr_Admin_list += "</list>" & vbCrLf
         Loop
         conn.Close()
@@ -91,7 +91,7 @@ Public Class Main
         mycmd = New OleDbCommand(sql_str, conn)
         mydr = mycmd.ExecuteReader()
         Do While mydr.Read
-            xmlStr_OrderPay_list &= "<list id='" & mydr(0) & "' info='" & mydr(1) & "'>" & vbCr & vbLf
+            xmlStr_OrderPay_list &= "<list id='" & mydr(0) & "' info='" & System.Security.SecurityElement.Escape(mydr(1).ToString()) & "'>" & vbCr & vbLf
             xmlStr_OrderPay_list += "</list>" & vbCrLf
         Loop
         conn.Close()
@@ -105,7 +105,7 @@ Public Class Main
         mycmd = New OleDbCommand(sql_str, conn)
         mydr = mycmd.ExecuteReader()
         Do While mydr.Read
-            xmlStr_Service_list &= "<list id='" & mydr(0) & "' info='" & mydr(1) & "'>" & vbCr & vbLf
+            xmlStr_Service_list &= "<list id='" & mydr(0) & "' info='" & System.Security.SecurityElement.Escape(mydr(1).ToString()) & "'>" & vbCr & vbLf
             xmlStr_Service_list += "</list>" & vbCrLf
         Loop
         conn.Close()
