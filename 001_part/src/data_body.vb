@@ -110,8 +110,8 @@ Public Class data_body
         End If
     End Sub
     ''' <summary>
-    ''' Moves the current row up one place by swapping its id_order with the row that holds nowtop -
-    ''' 1.
+    ''' Moves the current row up one place by swapping its id_order with the row that holds the next
+    ''' lower id_order.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If Me.DataGridView1.RowCount > 0 Then
@@ -123,7 +123,7 @@ Public Class data_body
             Dim id As Integer
             id = Me.DataGridView1.CurrentRow.Cells("id").Value
             nowtop = Me.DataGridView1.CurrentRow.Cells("id_order").Value
-            tempi = nowtop - 1
+            tempi = NeighbourOrder("whz_body", nowtop, True)
             maxtop = 1
             conn.Open()
             ' Here maxtop holds the smallest id_order. On an empty table it stays 1.
@@ -150,8 +150,6 @@ Public Class data_body
             cmd = New OleDbCommand(sqlstr, conn)
             cmd.ExecuteNonQuery()
 
-            ' If no row holds tempi, nothing changes here and the current row simply takes the
-            ' free value.
             sqlstr = "Update whz_body set id_order=id_order+1 where id_order=" & tempi & ""
             cmd = New OleDbCommand(sqlstr, conn)
             cmd.ExecuteNonQuery()
@@ -164,8 +162,8 @@ Public Class data_body
         End If
     End Sub
     ''' <summary>
-    ''' Mirror of Button4: it swaps with the row holding nowtop + 1, and maxtop is the largest
-    ''' id_order.
+    ''' Mirror of Button4: it swaps with the row holding the next higher id_order, and maxtop is
+    ''' the largest id_order.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If Me.DataGridView1.RowCount > 0 Then
@@ -177,7 +175,7 @@ Public Class data_body
             Dim id As Integer
             id = Me.DataGridView1.CurrentRow.Cells("id").Value
             nowtop = Me.DataGridView1.CurrentRow.Cells("id_order").Value
-            tempi = nowtop + 1
+            tempi = NeighbourOrder("whz_body", nowtop, False)
             maxtop = 1
             conn.Open()
             sqlstr = "select max(id_order) from whz_body"

@@ -131,9 +131,9 @@ Public Class data_child
       Dim objdr As OleDbDataReader
       id_int = DataGridView1.CurrentRow.Cells("id").Value
       temp_order = DataGridView1.CurrentRow.Cells("id_order").Value
-      ' The target is the slot directly above, e.g. order 5 swaps with order 4. This relies on
-      ' id_order values being consecutive.
-      temp_order_run = temp_order - 1
+      ' The target is the row directly above, e.g. order 5 swaps with order 4, or with order 3
+      ' when a delete left no 4.
+      temp_order_run = NeighbourOrder("whz_child", temp_order, True)
 
       objConn.Open()
       strSQL = "select min(id_order) from whz_child"
@@ -189,7 +189,7 @@ Public Class data_child
       temp_order = DataGridView1.CurrentRow.Cells("id_order").Value
       ' Mirror of the move up: the target is the slot directly below, e.g. order 4 swaps with
       ' order 5.
-      temp_order_run = temp_order + 1
+      temp_order_run = NeighbourOrder("whz_child", temp_order, False)
 
       objConn.Open()
       strSQL = "select max(id_order) from whz_child"

@@ -157,7 +157,7 @@ Public Class data_class
             Dim id2, id3, min_order_num, now_order_num As Integer
             id2 = DataGridView1.CurrentRow.Cells("id").Value
             now_order_num = DataGridView1.CurrentRow.Cells("id_order").Value
-            id3 = now_order_num - 1
+            id3 = NeighbourOrder("members_dj", now_order_num, True)
             ' This stays 1 when the table is empty or min(id_order) comes back NULL.
             min_order_num = 1
 
@@ -188,8 +188,6 @@ Public Class data_class
                 CmdStr = "Update members_dj set id_order=10000 where id_order=" & now_order_num & ""
                 cmd = New OleDbCommand(CmdStr, oleCn)
                 cmd.ExecuteNonQuery()
-                ' If no row holds now minus one, nothing shifts here, but the parked row still
-                ' takes that value.
                 CmdStr = "Update members_dj set id_order=id_order+1 where id_order=" & id3 & ""
                 cmd = New OleDbCommand(CmdStr, oleCn)
                 cmd.ExecuteNonQuery()
@@ -209,7 +207,7 @@ Public Class data_class
             Dim id2, id3, max_order_num, now_order_num As Integer
             id2 = DataGridView1.CurrentRow.Cells("id").Value
             now_order_num = DataGridView1.CurrentRow.Cells("id_order").Value
-            id3 = now_order_num + 1
+            id3 = NeighbourOrder("members_dj", now_order_num, False)
             max_order_num = 1
 
             oleCn.Open()
@@ -237,8 +235,6 @@ Public Class data_class
                 CmdStr = "Update members_dj set id_order=10000 where id_order=" & now_order_num & ""
                 cmd = New OleDbCommand(CmdStr, oleCn)
                 cmd.ExecuteNonQuery()
-                ' If no row holds now plus one, nothing shifts here, but the parked row still
-                ' takes that value.
                 CmdStr = "Update members_dj set id_order=id_order-1 where id_order=" & id3 & ""
                 cmd = New OleDbCommand(CmdStr, oleCn)
                 cmd.ExecuteNonQuery()

@@ -155,9 +155,9 @@ Public Class data_edu
             Dim sqlDim2 As String
             _id = Me.DataGridView1.CurrentRow.Cells("id").Value
             _up = Me.DataGridView1.CurrentRow.Cells("id_order").Value
-            ' end_order is the slot directly above. The swap relies on id_order values being
-            ' consecutive, so exactly one row holds that value.
-            end_order = _up - 1
+            ' end_order is the order of the row directly above, the largest one below _up, so gaps
+            ' left by deletes are skipped.
+            end_order = NeighbourOrder("whz_edu", _up, True)
             start_order = 1
             sqlconn.Open()
             '确定最小值
@@ -217,7 +217,7 @@ Public Class data_edu
             _id = Me.DataGridView1.CurrentRow.Cells("id").Value
             _up = Me.DataGridView1.CurrentRow.Cells("id_order").Value
             ' Mirror of moving up: end_order is the slot directly below.
-            end_order = _up + 1
+            end_order = NeighbourOrder("whz_edu", _up, False)
             start_order = 1
             sqlconn.Open()
             '确定最大值

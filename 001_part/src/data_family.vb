@@ -128,7 +128,7 @@ Public Class data_family
             Dim id_order_min As Integer = 1
             id = DataGridView1.CurrentRow.Cells("id").Value
             id_order = DataGridView1.CurrentRow.Cells("id_order").Value
-            id_order_in = id_order - 1
+            id_order_in = NeighbourOrder("whz_family", id_order, True)
             'Find the min id_order
             CN.Open()
             ' The top is the lowest stored order value, not grid position. The default of 1 is
@@ -163,8 +163,7 @@ Public Class data_family
                 CMD.ExecuteNonQuery()
 
                 ' Example: selected row 5 and neighbour 4. Step one sets 5 to 10000, this step moves 4
-                ' to 5, and the last step sets 10000 to 4. This relies on consecutive order values; if
-                ' no row holds id_order-1, this step changes nothing.
+                ' to 5, and the last step sets 10000 to 4.
                 SQL = "Update  whz_family set id_order=id_order+1 where id_order=@id_order_in"
                 CMD = New OleDbCommand(SQL, CN, TR)
                 CMD.Parameters.Add(New OleDbParameter("@id_order_in", OleDbType.Integer))
@@ -201,7 +200,7 @@ Public Class data_family
             Dim id_order_max As Integer = 1
             id = DataGridView1.CurrentRow.Cells("id").Value
             id_order = DataGridView1.CurrentRow.Cells("id_order").Value
-            id_order_in = id_order + 1
+            id_order_in = NeighbourOrder("whz_family", id_order, False)
 
             'Find the max id_order
             CN.Open()
@@ -227,7 +226,7 @@ Public Class data_family
 
             ' This is the same three-step swap as moving up, in the other direction. The row is
             ' parked at 10000, the row below shifts up by one, then the parked row takes
-            ' id_order+1, so 5 and 6 become 6 and 5.
+            ' id_order_in, so 5 and 6 become 6 and 5.
             SQL = "Update whz_family set id_order=10000 where id_order=@id_order"
             CMD = New OleDbCommand(SQL, CN)
             CMD.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))

@@ -121,9 +121,8 @@ Public Class data_mingzu
 
     '上移
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' Swaps the current row with the row whose id_order is one less, which assumes order
-        ' values are consecutive. If no row holds idorder - 1, the middle update changes nothing
-        ' and the row still takes that value.
+        ' Swaps the current row with the row above it, which holds the largest id_order below
+        ' idorder.
         If DataGridView1.RowCount > 0 Then
             Dim myConnection As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             Dim mySql As String
@@ -133,7 +132,7 @@ Public Class data_mingzu
             Dim idnum, idorderneigh, idorder, idmin As Integer
             idnum = DataGridView1.CurrentRow.Cells("id_num").Value
             idorder = DataGridView1.CurrentRow.Cells("id_order").Value
-            idorderneigh = idorder - 1
+            idorderneigh = NeighbourOrder("mingzu", idorder, True)
             idmin = 1
 
             myConnection.Open()
@@ -179,7 +178,8 @@ Public Class data_mingzu
 
     '下移
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        ' Mirror of moving up: swaps with the row whose id_order is idorder + 1.
+        ' Mirror of moving up: swaps with the row below, which holds the smallest id_order above
+        ' idorder.
         If DataGridView1.RowCount > 0 Then
             Dim myConnection As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             Dim mySql As String
@@ -189,7 +189,7 @@ Public Class data_mingzu
             Dim idnum, idorderneigh, idorder, idmax As Integer
             idnum = DataGridView1.CurrentRow.Cells("id_num").Value
             idorder = DataGridView1.CurrentRow.Cells("id_order").Value
-            idorderneigh = idorder + 1
+            idorderneigh = NeighbourOrder("mingzu", idorder, False)
             idmax = 1
 
             myConnection.Open()

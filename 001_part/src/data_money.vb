@@ -136,9 +136,9 @@ Public Class data_money
             academy_data = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             caozuoid = DataGridView1.CurrentRow.Cells("id").Value
             caozuoorder = DataGridView1.CurrentRow.Cells("id_order").Value
-            ' The row above is taken to be the one whose order is exactly one less. id_order
-            ' values are therefore expected to run without gaps.
-            txtorder = caozuoorder - 1
+            ' The row above is the one with the largest order below caozuoorder, so gaps left by
+            ' deletes are skipped.
+            txtorder = NeighbourOrder("whz_money", caozuoorder, True)
 
             academy_data.Open()
             strSQL = "select min(id_order) from whz_money"
@@ -199,8 +199,8 @@ Public Class data_money
             academy_data = New OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             caozuoid = DataGridView1.CurrentRow.Cells("id").Value
             caozuoorder = DataGridView1.CurrentRow.Cells("id_order").Value
-            ' The row below is taken to be the one whose order is exactly one more.
-            txtorder = caozuoorder + 1
+            ' The row below is the one with the smallest order above caozuoorder.
+            txtorder = NeighbourOrder("whz_money", caozuoorder, False)
 
             academy_data.Open()
             strSQL = "select max(id_order) from whz_money"

@@ -134,7 +134,7 @@ Public Class order_pay
     End Sub
 
     ''' <summary>
-    ''' Moves the selected row up by swapping its id_order with the row numbered one lower.
+    ''' Moves the selected row up by swapping its id_order with the row numbered next lower.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim conn As System.Data.OleDb.OleDbConnection
@@ -149,7 +149,7 @@ Public Class order_pay
             conn = New System.Data.OleDb.OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             intID = DataGridView1.CurrentRow.Cells("id").Value
             intOrder = DataGridView1.CurrentRow.Cells("id_order").Value
-            intOrderPre = intOrder - 1
+            intOrderPre = NeighbourOrder("order_pay", intOrder, True)
             intOrderMin = 1
             conn.Open()
             ' MIN is NULL only for an empty table, and then intOrderMin stays 1.
@@ -178,8 +178,6 @@ Public Class order_pay
                 cmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id_order", OleDbType.Integer))
                 cmd.Parameters("@id_order").Value = intOrder
                 cmd.ExecuteNonQuery()
-                ' The neighbour is taken as intOrder - 1, so this relies on consecutive numbers.
-                ' If there is a gap, no row shifts and the current row just takes the free number.
                 sql = "Update  order_pay set id_order=id_order+1 where id_order=@id_order"
                 cmd = New System.Data.OleDb.OleDbCommand(sql, conn)
                 cmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("@id_order", OleDbType.Integer))
@@ -197,7 +195,7 @@ Public Class order_pay
     End Sub
 
     ''' <summary>
-    ''' Mirror of Button4: swaps with the row numbered one higher. Example, moving 3 down: 3 becomes
+    ''' Mirror of Button4: swaps with the row numbered next higher. Example, moving 3 down: 3 becomes
     ''' 10000, 4 becomes 3, then 10000 becomes 4.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -213,7 +211,7 @@ Public Class order_pay
             conn = New System.Data.OleDb.OleDbConnection(ConfigurationManager.ConnectionStrings("DNS").ConnectionString)
             intID = DataGridView1.CurrentRow.Cells("id").Value
             intOrder = DataGridView1.CurrentRow.Cells("id_order").Value
-            intOrderNext = intOrder + 1
+            intOrderNext = NeighbourOrder("order_pay", intOrder, False)
             intOrderMax = 1
             conn.Open()
             sql = "select max(id_order) from order_pay"

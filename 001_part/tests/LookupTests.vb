@@ -118,6 +118,23 @@ Public Class LookupTests
     End Sub
 
     <Theory>
+    <MemberData(NameOf(Lists))>
+    Public Sub MovesSkipTheGapThatADeleteLeaves(ByVal list As String)
+        Dim t As String() = Tables(list)
+        For Each move As Integer() In {({1, 4}), ({0, 6})}
+            Dim f As Form = Open(list)
+            Harness.Answer = DialogResult.Yes
+            Cell(f, 1, t(1))
+            Click(f, "Button2")
+            Dim names As New List(Of String)(LookupTests.Names(t(0)).Split(","c))
+            Cell(f, move(0), "id_name")
+            Click(f, "Button" & move(1))
+            names.Reverse(0, 2)
+            Assert.Equal(String.Join(",", names), LookupTests.Names(t(0)))
+        Next
+    End Sub
+
+    <Theory>
     <InlineData("data_class_add", 15)>
     <InlineData("data_work_add", 15)>
     <InlineData("data_edu_add", 15)>
