@@ -3,7 +3,7 @@
 ''' 怎么获得正式版) are this form with their caption and text.
 ''' </summary>
 Public Class about_text
-    ' The contact lines the status bar shows (MDIParent1.2.vb).
+    ' The contact lines the status bar shows (MDIParent1.Startup.vb).
     Protected Const contact_text As String = "手机：555 0100 0000" & vbLf & "QQ：10000000（注明是星缘婚介软件）" & vbLf & "主页：http://www.xingyuan.example"
 
     Protected Sub New(ByVal caption As String, ByVal text As String)
