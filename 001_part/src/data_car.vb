@@ -177,7 +177,7 @@ Public Class data_car
             strSql = "Update whz_car set id_order=10000 where id_order=" & v_id_order & ""
             Command = New OleDb.OleDbCommand(strSql, DA)
             Command.ExecuteNonQuery()
-            strSql = "Update whz_car set id_order=" & v_id_order & " where id_order=" & prev_id_order & ""
+            strSql = "Update whz_car set id_order=id_order+1 where id_order=" & prev_id_order & ""
             Command = New OleDb.OleDbCommand(strSql, DA)
             Command.ExecuteNonQuery()
             strSql = "Update whz_car set id_order=" & prev_id_order & " where id_order=10000"

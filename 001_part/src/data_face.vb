@@ -165,7 +165,7 @@ Public Class data_face
                 Cmd = New OleDbCommand(Strsql, conn)
                 Cmd.ExecuteNonQuery()
 
-                Strsql = "Update  whz_face set id_order=" & DGV_Order & " where id_order=" & NewId & ""
+                Strsql = "Update  whz_face set id_order=id_order+1 where id_order=" & NewId & ""
                 Cmd = New OleDbCommand(Strsql, conn)
                 Cmd.ExecuteNonQuery()
 

@@ -175,9 +175,7 @@ Public Class data_house
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 
-            ' order_new is the nearest lower id_order, so across a gap the neighbour still
-            ' takes order_size.
-            str_sql = "Update  whz_house set id_order=" & order_size & " where id_order=" & order_new & ""
+            str_sql = "Update  whz_house set id_order=id_order+1 where id_order=" & order_new & ""
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 
@@ -232,7 +230,7 @@ Public Class data_house
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 
-            str_sql = "Update whz_house set id_order=" & order_size & " where id_order=" & order_new & ""
+            str_sql = "Update whz_house set id_order=id_order-1 where id_order=" & order_new & ""
             dbcomm = New OleDbCommand(str_sql, DNS)
             dbcomm.ExecuteNonQuery()
 

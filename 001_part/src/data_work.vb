@@ -185,9 +185,7 @@ CType(e.RowBounds.Location.Y + 4, Single))
             strsql = "Update whz_work set id_order=10000 where id_order=" & id_order2 & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
-            ' The neighbour is the row with the next smaller id_order, so gaps in the numbering
-            ' are skipped, and it takes the moved row's old value.
-            strsql = "Update whz_work set id_order=" & id_order2 & " where id_order=" & id_order_loc_end & ""
+            strsql = "Update whz_work set id_order=id_order+1 where id_order=" & id_order_loc_end & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
             strsql = "Update whz_work set id_order=" & id_order_loc_end & " where id_order=10000"
@@ -240,7 +238,7 @@ CType(e.RowBounds.Location.Y + 4, Single))
             strsql = "Update whz_work set id_order=10000 where id_order=" & id_order2 & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
-            strsql = "Update whz_work  set id_order=" & id_order2 & " where id_order=" & id_order_loc_end & ""
+            strsql = "Update whz_work  set id_order=id_order-1 where id_order=" & id_order_loc_end & ""
             oleDbCmd = New OleDbCommand(strsql, oleconn)
             oleDbCmd.ExecuteNonQuery()
             strsql = "Update whz_work   set id_order=" & id_order_loc_end & " where id_order=10000"

@@ -167,8 +167,7 @@ Public Class order_service
                 command11.ExecuteNonQuery()
 
 
-                ' x is the nearest id_order above i, so the row there takes i and the selected row takes x.
-                strSQL = "Update  order_service set id_order=" & i & " where id_order=" & x & ""
+                strSQL = "Update  order_service set id_order=id_order+1 where id_order=" & x & ""
                 Dim command1 As New OleDbCommand(strSQL, constr)
                 command1.ExecuteNonQuery()
 
@@ -220,7 +219,7 @@ Public Class order_service
                 command11.ExecuteNonQuery()
 
 
-                strSQL = "Update order_service set id_order=" & i & " where id_order=" & x & ""
+                strSQL = "Update order_service set id_order=id_order-1 where id_order=" & x & ""
                 Dim command1 As New OleDbCommand(strSQL, constr)
                 command1.ExecuteNonQuery()
 
