@@ -2,9 +2,8 @@ Imports System.Data.OleDb
 Imports System.Configuration
 
 ''' <summary>
-''' Maintains personality types in whz_xg. id_order sets the display position and is expected to run
-''' as consecutive integers, because the move buttons swap a row with whichever row holds id_order -
-''' 1 or + 1.
+''' Maintains personality types in whz_xg. id_order sets the display position; the move buttons
+''' swap a row with the row holding the next lower or higher id_order.
 ''' </summary>
 Public Class data_xg
 
@@ -107,16 +106,6 @@ Public Class data_xg
 
                     command.ExecuteNonQuery()
 
-                    '计算操作语句
-                    connection_string_sql = "Update whz_xg set id_order=id_order-1 where id_order>@id_order"
-
-                    command = New OleDbCommand(connection_string_sql, connection)
-
-                    command.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
-                    command.Parameters("@id_order").Value = DataGridView1.CurrentRow.Cells("id_order").Value
-
-                    command.ExecuteNonQuery()
-
                     connection.Close()
 
                     Me.load_data()
@@ -175,7 +164,7 @@ Public Class data_xg
             ' This is the value from the last load_data, not a fresh read from the table.
             id_order = DataGridView1.CurrentRow.Cells("id_order").Value
 
-            id_order_up = id_order - 1
+            id_order_up = NeighbourOrder("whz_xg", id_order, True)
 
             id_order_min = 1
 
@@ -244,7 +233,7 @@ Public Class data_xg
     End Sub
 
     ''' <summary>
-    ''' Mirror of moving up: this swaps with the row at id_order + 1 and stops at the largest
+    ''' Mirror of moving up: this swaps with the row at the next higher id_order and stops at the largest
     ''' id_order.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -261,7 +250,7 @@ Public Class data_xg
             id = DataGridView1.CurrentRow.Cells("id").Value
             id_order = DataGridView1.CurrentRow.Cells("id_order").Value
 
-            id_order_down = id_order + 1
+            id_order_down = NeighbourOrder("whz_xg", id_order, False)
             id_order_max = 1
 
 
