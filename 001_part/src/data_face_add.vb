@@ -73,7 +73,6 @@ Public Class data_face_add
         MyCom.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         MyCom.Parameters.Item("@id").Value = i
         MyCom.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        ' Stores the untrimmed text.
         MyCom.Parameters.Item("@id_name").Value = MyString1
         MyCom.Parameters.Add(New OleDbParameter("@id_order", OleDbType.Integer))
         MyCom.Parameters.Item("@id_order").Value = i0

@@ -80,7 +80,6 @@ Public Class data_face_edit
         MySQL = "update whz_face set id_name=@id_name where id=@id"
         MyCom = New OleDbCommand(MySQL, cn)
         MyCom.Parameters.Add(New OleDbParameter("@id_name", OleDbType.VarChar))
-        ' Stores the untrimmed text; only the checks use MyString1.
         MyCom.Parameters.Item("@id_name").Value = MyString1
         MyCom.Parameters.Add(New OleDbParameter("@id", OleDbType.Integer))
         MyCom.Parameters.Item("@id").Value = MemberId
