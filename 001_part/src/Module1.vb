@@ -45,9 +45,9 @@ Module Module1
         Return access_conn
     End Function
     Public Function MD5(ByVal strSource As String, ByVal Code As Short) As String ' code is 16 or 32
-        ' ASCIIEncoding turns every non-ASCII character into "?", so Chinese text of equal length
-        ' can produce the same digest.
-        Dim buffer() As Byte = New System.Text.ASCIIEncoding().GetBytes(strSource)
+        ' UTF-8 keeps every character apart, so Chinese text gives its own digest; ASCII text gives
+        ' the same bytes, and the stored digests of ASCII passwords still match.
+        Dim buffer() As Byte = New System.Text.UTF8Encoding().GetBytes(strSource)
         Dim md5Buffer() As Byte = CType(System.Security.Cryptography.CryptoConfig.CreateFromName("MD5"), System.Security.Cryptography.HashAlgorithm).ComputeHash(buffer)
 
         Dim result As String = ""

@@ -26,7 +26,9 @@ Public Class LoginTests
     Public Sub WrongPasswordIsRefused()
         Harness.FreshDatabase()
         Dim login As LoginForm1 = SignIn("admin", "654321")
-        Assert.Equal({"无效的密码，请重试!"}, Harness.Messages)
+        Harness.Scalar("update members_admin set admin_psd='" & MD5("红豆", 32) & "' where id=1")
+        login = SignIn("admin", "绿豆")
+        Assert.Equal({"无效的密码，请重试!", "无效的密码，请重试!"}, Harness.Messages)
         Assert.True(login.Visible)
         Assert.Equal(0L, Harness.Scalar("select count(*) from members_adminlog"))
     End Sub
