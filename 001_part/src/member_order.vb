@@ -250,9 +250,9 @@ Public Class member_order
             cmd.Parameters("@id_pay_class").Value = ComboBox3.SelectedValue
             cmd.Parameters.Add(New OleDb.OleDbParameter("@id_zt", OleDbType.Integer))
             cmd.Parameters("@id_zt").Value = ComboBox1.SelectedValue
-            cmd.Parameters.Add(New OleDb.OleDbParameter("@id_money", OleDbType.Integer))
-            ' The amount is stored as an integer parameter. The ".00元" label beside the box
-            ' reflects whole-yuan amounts.
+            cmd.Parameters.Add(New OleDb.OleDbParameter("@id_money", OleDbType.Double))
+            ' The amount goes in as a Double, as id_money is, so the cents that the numeric check
+            ' accepts are kept.
             cmd.Parameters("@id_money").Value = TextBox2.Text
             cmd.Parameters.Add(New OleDb.OleDbParameter("@id_fw_name", OleDbType.VarChar))
             ' The service is saved twice: its id in id_pay_class and its shown name in id_fw_name.

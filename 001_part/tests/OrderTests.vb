@@ -130,13 +130,13 @@ Public Class OrderTests
         Assert.True(f.Button4.Enabled)
         Assert.Equal(102, Opened(Of MemberInfo)(AddressOf f.Button4.PerformClick).MemberId)
         f.ComboBox1.SelectedValue = 1
-        f.TextBox2.Text = "500"
+        f.TextBox2.Text = "500.5"
         f.Button3.PerformClick()
         Dim no As Double = CDbl(Date.Today.ToString("yyyyMMdd") & "0001")
-        Assert.Equal("101,1,500.0,102,1", Harness.Scalar("select id_num || ',' || id_zt || ',' || id_money || ',' || id_from || ',' || id_user from members_order where id_no=" & no))
+        Assert.Equal("101,1,500.5,102,1", Harness.Scalar("select id_num || ',' || id_zt || ',' || id_money || ',' || id_from || ',' || id_user from members_order where id_no=" & no))
         Assert.Equal(0, f.TabControl1.SelectedIndex)
         Assert.Equal(3, f.DataGridView1.RowCount)
-        Assert.Equal("总共有3条记录，总计" & FormatCurrency(800, 2) & "元。", f.Label1.Text)
+        Assert.Equal("总共有3条记录，总计" & FormatCurrency(800.5, 2) & "元。", f.Label1.Text)
         Assert.Empty(Harness.Messages)
     End Sub
 
@@ -187,12 +187,13 @@ Public Class OrderTests
         f.TextBox1.Text = "102"
         Assert.True(f.Button1.Enabled)
         Assert.Equal(102, Opened(Of MemberInfo)(AddressOf f.Button1.PerformClick).MemberId)
+        f.TextBox2.Text = "300.5"
         For Each text As String In {"999", "x", "102"}
             f.TextBox1.Text = text
             f.Button3.PerformClick()
         Next
         Assert.Equal({"无此牵线编号!", "牵线编号为数字!"}, Harness.Messages)
-        Assert.Equal("102,2", Harness.Scalar("select id_from || ',' || id_user from members_order where id_no=2"))
+        Assert.Equal("102,2,300.5", Harness.Scalar("select id_from || ',' || id_user || ',' || id_money from members_order where id_no=2"))
     End Sub
 
     <Fact>
