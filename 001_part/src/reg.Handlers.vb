@@ -88,6 +88,7 @@ Partial Public Class reg
         Dim signdr As DataRow
         ' Zero is the placeholder's value, and no child regions are queried for it.
         If ComboBox25.SelectedValue = 0 Then
+            ComboBox26.DataSource = Nothing
             ComboBox26.Items.Insert(0, "--不限--")
             ComboBox26.SelectedIndex = 0
             Exit Sub
@@ -357,10 +358,9 @@ Partial Public Class reg
             Dim mydr As OleDbDataReader
             ntext = Trim(Me.TextBox1.Text)
             ndng = Len(ntext)
-            ' The anchored pattern requires the whole trimmed text to be ASCII digits. "123"
-            ' passes, and "12a" or "1 2" do not. There is no upper length, so a number above
-            ' 2147483647 passes here and then makes CInt throw.
-            Dim regex As New Text.RegularExpressions.Regex("^[0-9]{1,}$")
+            ' The anchored pattern requires the whole trimmed text to be one to nine ASCII digits,
+            ' so that CInt below can take it. "123" passes, and "12a" or "1 2" do not.
+            Dim regex As New Text.RegularExpressions.Regex("^[0-9]{1,9}$")
             strsql = ""
             If ndng = 0 Then
                 MessageBox.Show("系统未检测到您的输入的编号！", "红豆婚介管理软件", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -555,7 +555,7 @@ Partial Public Class reg
         Dim n As String = Trim(TextBox1.Text), h As String = Trim(TextBox2.Text), w As String = Trim(TextBox3.Text), name As String = Trim(TextBox4.Text)
         Dim q As String = Trim(TextBox10.Text), msn As String = Trim(TextBox11.Text), sj As String = Trim(TextBox12.Text), tel As String = Trim(TextBox13.Text), mail As String = Trim(TextBox15.Text)
         Dim re As String = "\w+([-+.']\w+)*@\w+([-.]\w+)*\.\w+([-.]\w+)*"
-        If Faulty(TextBox1, n = "", "系统未检测到您的输入的编号！") OrElse Faulty(TextBox1, Not System.Text.RegularExpressions.Regex.IsMatch(n, "^[0-9]{1,}$"), "会员编号必须为数字！") _
+        If Faulty(TextBox1, n = "", "系统未检测到您的输入的编号！") OrElse Faulty(TextBox1, Not System.Text.RegularExpressions.Regex.IsMatch(n, "^[0-9]{1,9}$"), "会员编号必须为数字！") _
             OrElse Faulty(TextBox1, Not IsDBNull(Scalar("select max(id) from members_user where id_num=?", CInt(n))), "编号不能重复") _
             OrElse Faulty(TextBox4, name = "", "系统未检测到你的真实姓名输入！") OrElse Faulty(TextBox4, Len(name) < 2 Or Len(name) > 6, "真实姓名输入格式不正确！") _
             OrElse Faulty(TextBox2, h = "", "系统未检测到您的输入身高！") OrElse Faulty(TextBox2, Not IsNumeric(h), "身高请输入数字！") _

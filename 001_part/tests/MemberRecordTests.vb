@@ -46,6 +46,9 @@ Public Class MemberRecordTests
         Dim png As New IO.MemoryStream
         Call New Bitmap(2, 2).Save(png, Imaging.ImageFormat.Png)
         Harness.Scalar("insert into members_photo (id_num,id_class,id_dj,id_sam_pic) values (1001,1,2,X'" & BitConverter.ToString(png.ToArray()).Replace("-", "") & "')")
+        f.ComboBox25.SelectedIndex = 1
+        f.ComboBox25.SelectedIndex = 0
+        Assert.Equal({"--不限--"}, f.ComboBox26.Items.Cast(Of Object).Select(Function(o) f.ComboBox26.GetItemText(o)))
         f.ToolStripButton1.PerformClick()
         Assert.Equal({"会员档案保存成功！"}, Harness.Messages)
         Assert.Equal("3|2", Harness.Scalar("select id_photo_zt||'|'||id_photo_dj from members_user where id_num=1001 and length(id_photo)>0"))
@@ -80,7 +83,11 @@ Public Class MemberRecordTests
         Harness.Scalar("insert into members_user (id_num) values (1001)")
         f.TextBox4.Text = "张小红"
         f.ToolStripButton1.PerformClick()
-        Assert.Equal({"系统未检测到你的真实姓名输入！", "编号不能重复"}, Harness.Messages)
+        f.TextBox1.Text = "12345678901"
+        f.ToolStripButton1.PerformClick()
+        Harness.Answer = DialogResult.Yes
+        f.Button2.PerformClick()
+        Assert.Equal({"系统未检测到你的真实姓名输入！", "编号不能重复", "会员编号必须为数字！", "一旦上传照片，会员编号就不可更改！", "会员编号必须为数字！"}, Harness.Messages)
         Assert.Equal(1L, Harness.Scalar("select count(*) from members_user"))
     End Sub
 
