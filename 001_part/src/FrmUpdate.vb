@@ -15,7 +15,7 @@ Public Class FrmUpdate
     Private Sub FrmUpdate_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             If t.ThreadState = ThreadState.Running Or t.ThreadState = ThreadState.WaitSleepJoin Then e.Cancel = True
-            Me.Dispose()
+            If Not e.Cancel Then Me.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -27,6 +27,7 @@ Public Class FrmUpdate
             If reply.Status = IPStatus.Success Then
                 If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
                     Me.Dispose()
+                    Exit Sub
                 End If
                 ' 网络通顺
                 ' 开启线程，开始更新
@@ -52,11 +53,11 @@ Public Class FrmUpdate
             ws.UserAgent = Config.UA
             StrLocalVer = Config.VER                            ' 获取本地版本号
             StrServerVer = ws.ServerVer()                       ' 获取服务器版本号
-            InitUi()
-            Me.Refresh()
+            Ui(AddressOf InitUi)
+            Ui(AddressOf Me.Refresh)
             Threading.Thread.Sleep(2000)                        '挺住2秒以便用户看清版本号
             '比较 本地版本号/ 服务器版本号
-            If StrLocalVer < StrServerVer Then
+            If New Version(StrLocalVer).CompareTo(New Version(StrServerVer)) < 0 Then
 
                 Dim olddb, newDb As String                      ' 备份文件到bak目录
                 olddb = Application.StartupPath & "\bak\mydb.mdb"
@@ -69,7 +70,7 @@ Public Class FrmUpdate
                     File.Copy(newDb, olddb)
                 End If
 
-                pb.Visible = True
+                Ui(Sub() pb.Visible = True)
                 '----------FROM  服务器一侧，替换文件-------------------
                 Files = ws.NewFileFiles()
                 If Not Files Is Nothing Then
@@ -83,14 +84,14 @@ Public Class FrmUpdate
                     Dim i As Integer
                     For i = 0 To IntFileCount - 1
                         Me.DownFile(Config.ServerUrl & "/NewFiles/" & Files(i))
-                        l_文件数.Text = (IntFileCount - i - 1)
+                        Ui(Sub() l_文件数.Text = (IntFileCount - i - 1))
                     Next
                     Config.VER = StrServerVer
                     Config.DataBaseNew = "1"
                 End If
                 startExe()
             Else
-                pb.Visible = False
+                Ui(Sub() pb.Visible = False)
                 w("您的版本是最新版本，无须更新。。。")
             End If
         Catch ex As Exception
@@ -149,8 +150,8 @@ Public Class FrmUpdate
             r.CookieContainer = New CookieContainer()
             Dim Resp As HttpWebResponse = r.GetResponse
             ConentLen = Resp.ContentLength
-            pb.Minimum = 0
-            pb.Maximum = Resp.ContentLength
+            Ui(Sub() pb.Minimum = 0)
+            Ui(Sub() pb.Maximum = Resp.ContentLength)
             Dim FS As New FileStream(filePath, FileMode.Create)
             br = New BinaryReader(Resp.GetResponseStream)
             bw = New BinaryWriter(FS)
@@ -158,14 +159,13 @@ Public Class FrmUpdate
             Do While ReadLen > 0
                 Count += ReadLen
                 SumReadLen += ReadLen
-                pb.Value = SumReadLen
+                Ui(Sub() pb.Value = SumReadLen)
                 bw.Write(BufferRead, 0, ReadLen)
                 ReadLen = br.Read(BufferRead, 0, BufferRead.Length)
                 w("进度：" & (SumReadLen / ConentLen).ToString("p"))
             Loop
         Catch ex As Exception
-            MsgBox(ex.Message & Url)
-            Exit Sub
+            Throw New IOException(ex.Message & Url, ex)
         Finally
             If Not bw Is Nothing Then bw.Close()
             If Not br Is Nothing Then br.Close()
@@ -185,6 +185,16 @@ Public Class FrmUpdate
     ''' 输出消息
     ''' </summary><remarks></remarks>
     Public Sub w(ByVal StrInfo As String)
-        l_info.Text = (StrInfo)
+        Ui(Sub() l_info.Text = (StrInfo))
+    End Sub
+    ''' <summary>
+    ''' 在窗体的线程上改控件：更新线程不能直接改
+    ''' </summary><remarks></remarks>
+    Private Sub Ui(ByVal a As MethodInvoker)
+        If InvokeRequired Then
+            Invoke(a)
+        Else
+            a()
+        End If
     End Sub
 End Class

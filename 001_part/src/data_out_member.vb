@@ -198,20 +198,20 @@ Public Class data_out_member
                             ' because the select above and sqlstate1 walk the list the same way;
                             ' e.g. two checked fields give "insert into 会员表(A,B,id_end)
                             ' Values('a','b','1')".
-                            sqlinsert = "insert into 会员表(" & sqlstate1 & "id_end) Values('"
+                            sqlinsert = "insert into 会员表(" & sqlstate1 & "id_end) Values("
                             sqlstate2 = ""
                             ' Starts at 1 because grid column 0 holds the id selected first, and
                             ' the new table has no column for it.
                             For i = 1 To DataGridView1.ColumnCount - 1
                                 If Not (DataGridView1.Rows(i1).Cells(i).Value Is Nothing) Then
                                     ' Every value is sent as a quoted string, with single quotes
-                                    ' doubled so a value containing ' does not end the literal.
-                                    sqlstate2 = sqlstate2 & DataGridView1.Rows(i1).Cells(i).Value.ToString.Trim.Replace("'", "''") & "','"
+                                    ' doubled so a value containing ' does not end the literal; an
+                                    ' empty field goes in as Null, which a date or integer column takes.
+                                    sqlstate2 = sqlstate2 & If(IsDBNull(DataGridView1.Rows(i1).Cells(i).Value), "Null,", "'" & DataGridView1.Rows(i1).Cells(i).Value.ToString.Trim.Replace("'", "''") & "',")
                                 End If
                             Next
-                            ' id_end ends every value list with the constant '1', which also
-                            ' closes the "','" left after the last field.
-                            sqlinsert = sqlinsert & sqlstate2 & "1')"
+                            ' id_end ends every value list with the constant '1'.
+                            sqlinsert = sqlinsert & sqlstate2 & "'1')"
                             Dim cmd5 As New OleDbCommand(sqlinsert, myconaccess)
                             cmd5.ExecuteNonQuery()
                             ProgressBar1.Value = i1 + 1 '进度

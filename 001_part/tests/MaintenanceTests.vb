@@ -11,7 +11,8 @@ Public Class MaintenanceTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Directory.Delete(Temp, True)
+        ' The update tests' child process runs this class too and may have removed it already.
+        If Directory.Exists(Temp) Then Directory.Delete(Temp, True)
     End Sub
 
     ''' <summary>A member row in a database that the program has created from mydb.sql.</summary>
@@ -91,10 +92,11 @@ Public Class MaintenanceTests
     End Sub
 
     ''' <summary>Opens the export with only 姓名 and 手机 checked, format by radio button.</summary>
-    Private Function Export(ByVal format As RadioButton, ByVal form As data_out_member, ByVal file As String) As data_out_member
+    Private Function Export(ByVal format As RadioButton, ByVal form As data_out_member, ByVal file As String, Optional ByVal joinDate As Boolean = False) As data_out_member
         form.Button2.PerformClick()
         form.CheckedListBox1.SetItemChecked(1, True)
         form.CheckedListBox1.SetItemChecked(9, True)
+        form.CheckedListBox1.SetItemChecked(11, joinDate)
         format.Checked = True
         ChooseFile(form.SaveFileDialog1, file)
         form.Button4.PerformClick()
@@ -110,9 +112,10 @@ Public Class MaintenanceTests
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim f As New data_out_member
         f.Show()
-        Export(f.RadioButton1, f, file)
+        Export(f.RadioButton1, f, file, True)
         Assert.Equal({"数据导出成功！"}, Harness.Messages)
-        Assert.Equal("I_id,姓名,手机,id_end", ScalarIn(file, "select group_concat(name) from pragma_table_info('会员表')"))
+        Assert.Equal("I_id,姓名,手机,入会时间,id_end", ScalarIn(file, "select group_concat(name) from pragma_table_info('会员表')"))
+        Assert.Equal(2L, ScalarIn(file, "select count(*) from 会员表 where 入会时间 is null"))
         Assert.Equal("张三 13800000001 1,李四 13800000002 1", ScalarIn(file, "select group_concat(姓名 || ' ' || 手机 || ' ' || id_end) from 会员表"))
     End Sub
 
@@ -174,29 +177,50 @@ Public Class MaintenanceTests
         End Try
     End Sub
 
+    ''' <summary>Runs the named test of this class again in a child process, as ProcUpdate ends its process after an update.</summary>
+    Private Sub InChild(ByVal test As String)
+        Dim info As New ProcessStartInfo("mono", """" & Assembly.GetExecutingAssembly().Location & """ -method " & GetType(MaintenanceTests).FullName & "." & test)
+        info.UseShellExecute = False
+        info.EnvironmentVariables("UPDATE_TEST_CHILD") = "1"
+        Using child As Process = Process.Start(info)
+            Dim ended As Boolean = child.WaitForExit(60000)
+            If Not ended Then child.Kill()
+            Assert.True(ended)
+            Assert.Equal(0, child.ExitCode)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub UpdateCheckFindsTheNewerVersionAndDownloadsTheOfferedFile()
         If Environment.GetEnvironmentVariable("UPDATE_TEST_CHILD") = "1" Then
-            ' Here in the child process started below, as ProcUpdate ends its process after an update.
             Call New FrmUpdate().ProcUpdate()
             Return
         End If
         Harness.FreshDatabase()
-        WithUpdateService("9.9", Sub()
-                                     Dim info As New ProcessStartInfo("mono", """" & Assembly.GetExecutingAssembly().Location & """ -method " & GetType(MaintenanceTests).FullName & ".UpdateCheckFindsTheNewerVersionAndDownloadsTheOfferedFile")
-                                     info.UseShellExecute = False
-                                     info.EnvironmentVariables("UPDATE_TEST_CHILD") = "1"
-                                     Using child As Process = Process.Start(info)
-                                         Dim ended As Boolean = child.WaitForExit(60000)
-                                         If Not ended Then child.Kill()
-                                         Assert.True(ended)
-                                         Assert.Equal(0, child.ExitCode)
-                                     End Using
-                                     Assert.Equal("新版本", File.ReadAllText(Path.Combine(Application.StartupPath, "update9", "readme.txt")))
-                                     Assert.Equal("9.9", Config.VER)
-                                     Assert.Equal("1", Config.DataBaseNew)
-                                     Assert.True(File.Exists(Path.Combine(Application.StartupPath, "bak", "mydb.mdb")))
-                                 End Sub)
+        WithUpdateService("10.0", Sub()
+                                      Config.VER = "9.0"
+                                      InChild("UpdateCheckFindsTheNewerVersionAndDownloadsTheOfferedFile")
+                                      Assert.Equal("新版本", File.ReadAllText(Path.Combine(Application.StartupPath, "update9", "readme.txt")))
+                                      Assert.Equal("10.0", Config.VER)
+                                      Assert.Equal("1", Config.DataBaseNew)
+                                      Assert.True(File.Exists(Path.Combine(Application.StartupPath, "bak", "mydb.mdb")))
+                                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCheckKeepsTheVersionWhenADownloadFails()
+        If Environment.GetEnvironmentVariable("UPDATE_TEST_CHILD") = "1" Then
+            Harness.FreshDatabase()
+            Call New FrmUpdate().ProcUpdate()
+            Return
+        End If
+        Harness.FreshDatabase()
+        Dim before As String = Config.VER
+        WithUpdateService("10.0", Sub()
+                                      Directory.CreateDirectory(Path.Combine(Application.StartupPath, "update9", "readme.txt"))
+                                      InChild("UpdateCheckKeepsTheVersionWhenADownloadFails")
+                                      Assert.Equal(before, Config.VER)
+                                  End Sub)
     End Sub
 
     <Fact>
