@@ -53,8 +53,8 @@ Public Class FrmUpdate
             ws.UserAgent = Config.UA
             StrLocalVer = Config.VER                            ' 获取本地版本号
             StrServerVer = ws.ServerVer()                       ' 获取服务器版本号
-            Ui(AddressOf InitUi)
-            Ui(AddressOf Me.Refresh)
+            OnUiThread(Me, AddressOf InitUi)
+            OnUiThread(Me, AddressOf Me.Refresh)
             Threading.Thread.Sleep(2000)                        '挺住2秒以便用户看清版本号
             '比较 本地版本号/ 服务器版本号
             If New Version(StrLocalVer).CompareTo(New Version(StrServerVer)) < 0 Then
@@ -70,7 +70,7 @@ Public Class FrmUpdate
                     File.Copy(newDb, olddb)
                 End If
 
-                Ui(Sub() pb.Visible = True)
+                OnUiThread(Me, Sub() pb.Visible = True)
                 '----------FROM  服务器一侧，替换文件-------------------
                 Files = ws.NewFileFiles()
                 If Not Files Is Nothing Then
@@ -84,14 +84,14 @@ Public Class FrmUpdate
                     Dim i As Integer
                     For i = 0 To IntFileCount - 1
                         Me.DownFile(Config.ServerUrl & "/NewFiles/" & Files(i))
-                        Ui(Sub() l_文件数.Text = (IntFileCount - i - 1))
+                        OnUiThread(Me, Sub() l_文件数.Text = (IntFileCount - i - 1))
                     Next
                     Config.VER = StrServerVer
                     Config.DataBaseNew = "1"
                 End If
                 startExe()
             Else
-                Ui(Sub() pb.Visible = False)
+                OnUiThread(Me, Sub() pb.Visible = False)
                 w("您的版本是最新版本，无须更新。。。")
             End If
         Catch ex As Exception
@@ -150,8 +150,8 @@ Public Class FrmUpdate
             r.CookieContainer = New CookieContainer()
             Dim Resp As HttpWebResponse = r.GetResponse
             ConentLen = Resp.ContentLength
-            Ui(Sub() pb.Minimum = 0)
-            Ui(Sub() pb.Maximum = Resp.ContentLength)
+            OnUiThread(Me, Sub() pb.Minimum = 0)
+            OnUiThread(Me, Sub() pb.Maximum = Resp.ContentLength)
             Dim FS As New FileStream(filePath, FileMode.Create)
             br = New BinaryReader(Resp.GetResponseStream)
             bw = New BinaryWriter(FS)
@@ -159,7 +159,7 @@ Public Class FrmUpdate
             Do While ReadLen > 0
                 Count += ReadLen
                 SumReadLen += ReadLen
-                Ui(Sub() pb.Value = SumReadLen)
+                OnUiThread(Me, Sub() pb.Value = SumReadLen)
                 bw.Write(BufferRead, 0, ReadLen)
                 ReadLen = br.Read(BufferRead, 0, BufferRead.Length)
                 w("进度：" & (SumReadLen / ConentLen).ToString("p"))
@@ -185,16 +185,6 @@ Public Class FrmUpdate
     ''' 输出消息
     ''' </summary><remarks></remarks>
     Public Sub w(ByVal StrInfo As String)
-        Ui(Sub() l_info.Text = (StrInfo))
-    End Sub
-    ''' <summary>
-    ''' 在窗体的线程上改控件：更新线程不能直接改
-    ''' </summary><remarks></remarks>
-    Private Sub Ui(ByVal a As MethodInvoker)
-        If InvokeRequired Then
-            Invoke(a)
-        Else
-            a()
-        End If
+        OnUiThread(Me, Sub() l_info.Text = (StrInfo))
     End Sub
 End Class

@@ -315,8 +315,6 @@ Public Class LoginForm1
 
     Private Delegate Sub dd()
     Private Delegate Sub delagateSetText(ByVal t As String)
-    Private Delegate Sub delagateSetUi(ByVal okEnabled As Boolean, ByVal pbVisible As Boolean)
-    Private Delegate Sub delagateSetProgress(ByVal max As Integer, ByVal value As Integer)
 
     Sub startExe()
         Dim exe As String = Application.StartupPath & "\setup.exe"
@@ -390,30 +388,22 @@ Public Class LoginForm1
         w("联系服务器。检测更新中。。。")
     End Sub
     Sub w(ByVal StrInfo As String)
-        If Label1.InvokeRequired Then
-            Label1.Invoke(New delagateSetText(AddressOf w), StrInfo)
-        Else
-            Label1.Text = StrInfo
-        End If
+        OnUiThread(Label1, Sub() Label1.Text = StrInfo)
     End Sub
 
     Private Sub SetUi(ByVal okEnabled As Boolean, ByVal pbVisible As Boolean)
-        If Me.InvokeRequired Then
-            Me.Invoke(New delagateSetUi(AddressOf SetUi), okEnabled, pbVisible)
-        Else
-            OK.Enabled = okEnabled
-            pb.Visible = pbVisible
-        End If
+        OnUiThread(Me, Sub()
+                           OK.Enabled = okEnabled
+                           pb.Visible = pbVisible
+                       End Sub)
     End Sub
 
     Private Sub SetProgress(ByVal max As Integer, ByVal value As Integer)
-        If pb.InvokeRequired Then
-            pb.Invoke(New delagateSetProgress(AddressOf SetProgress), max, value)
-        Else
-            pb.Minimum = 0
-            pb.Maximum = max
-            pb.Value = value
-        End If
+        OnUiThread(pb, Sub()
+                           pb.Minimum = 0
+                           pb.Maximum = max
+                           pb.Value = value
+                       End Sub)
     End Sub
 
 End Class

@@ -124,4 +124,13 @@ Module Module1
             conn.Close()
         End Try
     End Function
+
+    ''' <summary>Runs a on the thread that owns c: an update thread may not set controls itself.</summary>
+    Public Sub OnUiThread(ByVal c As Control, ByVal a As MethodInvoker)
+        If c.InvokeRequired Then
+            c.Invoke(a)
+        Else
+            a()
+        End If
+    End Sub
 End Module
